@@ -187,7 +187,7 @@ Module Module2
     Public byteCnvID As Byte
     Public Function AppPath() As String
         Return System.IO.Path.GetDirectoryName( _
-            System.Reflection.Assembly.GetExecutingAssembly.GetName().CodeBase.ToString _
+            New Uri(System.Reflection.Assembly.GetExecutingAssembly.GetName().CodeBase).LocalPath _
          )
     End Function
 End Module

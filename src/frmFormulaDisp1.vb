@@ -469,12 +469,12 @@ Public Class frmFormulaDisp1
                     ipString(q + 8) = lblValO8.Text & " = " & txtValOP8.Text & Chr(13)
             End Select
             ' The file name is the formula title followed by the seconds of the current time,
-            ' which run from 0 to 59. A save at 10:15:42 for title "Beam" goes to \My
-            ' Documents\Beam42.txt. Two saves at the same second of any minute hit the same file.
+            ' which run from 0 to 59. A save at 10:15:42 for title "Beam" goes to Beam42.txt in
+            ' the user's documents folder. Two saves at the same second of any minute hit the same file.
             ' The StreamWriter opens in append mode, so the second report is added to the end
             ' rather than replacing the first.
-            Dim fname As String = rec4.Fields(2).Value & Second(TimeOfDay)
-            Dim objstreamwriter As New StreamWriter("\My Documents\" & fname & ".txt", True)
+            Dim fname As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), rec4.Fields(2).Value & Second(TimeOfDay))
+            Dim objstreamwriter As New StreamWriter(fname & ".txt", True)
 
             For i = 0 To b
                 ' WriteLine adds its own line break after every entry. Entries that are Chr(13),
@@ -485,7 +485,7 @@ Public Class frmFormulaDisp1
 
             ' The message appears before Close. The StreamWriter buffers its output, so the file
             ' is complete only after the Close below.
-            MsgBox("File Saved As \My Documents\" & fname & ".txt", MsgBoxStyle.Information, "EngCalc - CYVELOR Tech")
+            MsgBox("File Saved As " & fname & ".txt", MsgBoxStyle.Information, "EngCalc - CYVELOR Tech")
             objstreamwriter.Close()
             rec4.Close()
         End If

@@ -21,6 +21,11 @@ Partial Class frmMain
     Friend WithEvents MenuItem6 As System.Windows.Forms.MenuItem
     Friend WithEvents Panel5 As System.Windows.Forms.Panel
     Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents MenuItem2 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem9 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem10 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem11 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem4 As System.Windows.Forms.MenuItem
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -44,6 +49,23 @@ Partial Class frmMain
         Me.Panel3 = New System.Windows.Forms.Panel
         Me.Panel5 = New System.Windows.Forms.Panel
         Me.Label1 = New System.Windows.Forms.Label
+        Me.MenuItem2 = New System.Windows.Forms.MenuItem
+        Me.MenuItem9 = New System.Windows.Forms.MenuItem
+        Me.MenuItem10 = New System.Windows.Forms.MenuItem
+        Me.MenuItem11 = New System.Windows.Forms.MenuItem
+        Me.MenuItem4 = New System.Windows.Forms.MenuItem
+        '
+        'MenuItem2
+        '
+        Me.MenuItem2.MenuItems.Add(Me.MenuItem9)
+        Me.MenuItem2.MenuItems.Add(Me.MenuItem10)
+        Me.MenuItem2.MenuItems.Add(Me.MenuItem11)
+        Me.MenuItem2.MenuItems.Add(Me.MenuItem4)
+        Me.MenuItem2.Text = "Tools |"
+        Me.MenuItem9.Text = "New"
+        Me.MenuItem10.Text = "Options"
+        Me.MenuItem11.Text = "Unit Converter"
+        Me.MenuItem4.Text = "Exit"
         '
         'MenuItem5
         '
@@ -115,6 +137,7 @@ Partial Class frmMain
         'MainMenu2
         '
         Me.MainMenu2.MenuItems.Add(Me.MenuItem1)
+        Me.MainMenu2.MenuItems.Add(Me.MenuItem2)
         Me.MainMenu2.MenuItems.Add(Me.MenuItem3)
         '
         'Panel3

@@ -492,7 +492,7 @@ ii15:       For z = 0 To 16
     Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub MenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem9.Click
         flap11 = 1
         Dim f9 As New frmNew
         f9.Show()
@@ -502,7 +502,7 @@ ii15:       For z = 0 To 16
         f9.cbUnit.Items.Clear()
     End Sub
 
-    Private Sub MenuItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem10.Click
         flap11 = 1
         Dim f10 As New frmoption
         f10.Show()
@@ -517,7 +517,7 @@ ii15:       For z = 0 To 16
 
     End Sub
 
-    Private Sub MenuItem11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem11.Click
         flap11 = 1
         Dim f12 As New frmUnitConvert
         f12.Show()
@@ -543,7 +543,7 @@ ii15:       For z = 0 To 16
         End If
     End Sub
 
-    Private Sub MenuItem4_Click1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem4_Click1(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
         Application.Exit()
     End Sub
 

@@ -121,9 +121,9 @@ Public Class frmOhmsLaw
         ' here; a save at 12:03:41 writes 41.txt.
         Header = Findings(0) & Second(Now)
         ' The True flag appends, so saves made at the same second of different minutes go into one
-        ' file. The leading backslash roots the path at the current drive, and the writer throws
-        ' if that folder does not exist.
-        MyFile = New System.IO.StreamWriter("\My Documents\" & Header & ".txt", True)
+        ' file, in the user's documents folder.
+        Header = System.IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), Header)
+        MyFile = New System.IO.StreamWriter(Header & ".txt", True)
         Findings(0) = "Ohm's Law"
         MyFile.WriteLine(Findings(0))
         Findings(1) = vbCr
@@ -138,7 +138,7 @@ Public Class frmOhmsLaw
         MyFile.WriteLine(Findings(5))
         ' The message box is modal and opens before Close, so buffered lines may not reach the
         ' file until the user dismisses it.
-        MsgBox("File Saved As \My Documents\" + Header + ".txt", MsgBoxStyle.Information, "EngCalc - CYVELOR Tech")
+        MsgBox("File Saved As " + Header + ".txt", MsgBoxStyle.Information, "EngCalc - CYVELOR Tech")
 
         MyFile.Close()
 

@@ -129,50 +129,50 @@ Public Class frmUnitConvert
         If ua = "1021" Or ua = "1015" Or ua = "1017" Or ua = "1020" Then
 
             ' special conversion for temperature
-            If lstUnitTo.Text = "Fahrenheit" Or lstUnitTo.Text = "ºF" Then
+            If lstUnitFrm.Text = "Fahrenheit" Or lstUnitFrm.Text = "ºF" Then
                 ' A unit matches by its full name or its degree-symbol label. A pair that matches
                 ' no branch leaves txtOutput as it was.
-                If lstUnitFrm.Text = "Fahrenheit" Or lstUnitFrm.Text = "ºF" Then
+                If lstUnitTo.Text = "Fahrenheit" Or lstUnitTo.Text = "ºF" Then
                     ' For the same unit the text is copied as typed, not parsed.
                     txtOutput.Text = txtInput.Text
-                ElseIf lstUnitFrm.Text = "Celsius" Or lstUnitFrm.Text = "ºC" Then
+                ElseIf lstUnitTo.Text = "Celsius" Or lstUnitTo.Text = "ºC" Then
                     txtOutput.Text = (CDbl(Trim(txtInput.Text)) - 32) / 1.8
-                ElseIf lstUnitFrm.Text = "Rankine" Or lstUnitFrm.Text = "ºR" Then
+                ElseIf lstUnitTo.Text = "Rankine" Or lstUnitTo.Text = "ºR" Then
                     txtOutput.Text = CDbl(Trim(txtInput.Text)) + 459.67
-                ElseIf lstUnitFrm.Text = "Kelvin" Or lstUnitFrm.Text = "ºK" Then
+                ElseIf lstUnitTo.Text = "Kelvin" Or lstUnitTo.Text = "ºK" Then
                     txtOutput.Text = (CDbl(Trim(txtInput.Text)) + 459.67) / 1.8
                 End If
 
-            ElseIf lstUnitTo.Text = "Celsius" Or lstUnitTo.Text = "ºC" Then
-                If lstUnitFrm.Text = "Celsius" Or lstUnitFrm.Text = "ºC" Then
+            ElseIf lstUnitFrm.Text = "Celsius" Or lstUnitFrm.Text = "ºC" Then
+                If lstUnitTo.Text = "Celsius" Or lstUnitTo.Text = "ºC" Then
                     txtOutput.Text = txtInput.Text
-                ElseIf lstUnitFrm.Text = "Fahrenheit" Or lstUnitFrm.Text = "ºF" Then
+                ElseIf lstUnitTo.Text = "Fahrenheit" Or lstUnitTo.Text = "ºF" Then
                     txtOutput.Text = CDbl(Trim(txtInput.Text)) * 1.8 + 32
 
-                ElseIf lstUnitFrm.Text = "Rankine" Or lstUnitFrm.Text = "ºR" Then
+                ElseIf lstUnitTo.Text = "Rankine" Or lstUnitTo.Text = "ºR" Then
                     txtOutput.Text = CDbl(Trim(txtInput.Text)) * 1.8 + 491.67
-                ElseIf lstUnitFrm.Text = "Kelvin" Or lstUnitFrm.Text = "ºK" Then
+                ElseIf lstUnitTo.Text = "Kelvin" Or lstUnitTo.Text = "ºK" Then
                     txtOutput.Text = CDbl(Trim(txtInput.Text)) + 273.15
                 End If
 
-            ElseIf lstUnitTo.Text = "Rankine" Or lstUnitTo.Text = "ºR" Then
-                If lstUnitFrm.Text = "Rankine" Or lstUnitFrm.Text = "ºR" Then
+            ElseIf lstUnitFrm.Text = "Rankine" Or lstUnitFrm.Text = "ºR" Then
+                If lstUnitTo.Text = "Rankine" Or lstUnitTo.Text = "ºR" Then
                     txtOutput.Text = Trim(txtInput.Text)
-                ElseIf lstUnitFrm.Text = "Fahrenheit" Or lstUnitFrm.Text = "ºF" Then
+                ElseIf lstUnitTo.Text = "Fahrenheit" Or lstUnitTo.Text = "ºF" Then
                     txtOutput.Text = CDbl(Trim(txtInput.Text)) - 459.67
-                ElseIf lstUnitFrm.Text = "Celsius" Or lstUnitFrm.Text = "ºC" Then
+                ElseIf lstUnitTo.Text = "Celsius" Or lstUnitTo.Text = "ºC" Then
                     txtOutput.Text = (CDbl(Trim(txtInput.Text)) - 491.67) / 1.8
-                ElseIf lstUnitFrm.Text = "Kelvin" Or lstUnitFrm.Text = "ºK" Then
+                ElseIf lstUnitTo.Text = "Kelvin" Or lstUnitTo.Text = "ºK" Then
                     txtOutput.Text = CDbl(Trim(txtInput.Text)) / 1.8
                 End If
-            ElseIf lstUnitTo.Text = "Kelvin" Or lstUnitTo.Text = "ºK" Then
-                If lstUnitFrm.Text = "Kelvin" Or lstUnitFrm.Text = "ºK" Then
+            ElseIf lstUnitFrm.Text = "Kelvin" Or lstUnitFrm.Text = "ºK" Then
+                If lstUnitTo.Text = "Kelvin" Or lstUnitTo.Text = "ºK" Then
                     txtOutput.Text = Trim(txtInput.Text)
-                ElseIf lstUnitFrm.Text = "Fahrenheit" Or lstUnitFrm.Text = "ºF" Then
+                ElseIf lstUnitTo.Text = "Fahrenheit" Or lstUnitTo.Text = "ºF" Then
                     txtOutput.Text = CDbl(Trim(txtInput.Text)) * 1.8 - 459.67
-                ElseIf lstUnitFrm.Text = "Celsius" Or lstUnitFrm.Text = "ºC" Then
+                ElseIf lstUnitTo.Text = "Celsius" Or lstUnitTo.Text = "ºC" Then
                     txtOutput.Text = CDbl(Trim(txtInput.Text)) - 273.15
-                ElseIf lstUnitFrm.Text = "Rankine" Or lstUnitFrm.Text = "ºR" Then
+                ElseIf lstUnitTo.Text = "Rankine" Or lstUnitTo.Text = "ºR" Then
                     txtOutput.Text = CDbl(Trim(txtInput.Text)) * 1.8
                 End If
 
