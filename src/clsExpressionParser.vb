@@ -1,22 +1,23 @@
 ''' <summary>
 ''' Reads an expression such as "sqrt(16)+2^3" or "3*-2" and returns its value. It knows numbers,
 ''' + - * / ^ (^ binds tightest and to the right), brackets, a sign before any operand, and the
-''' functions that the Evaluator's keys type, in any case, with angles in radians. Text it cannot
-''' read gives NaN, which the callers show as invalid.
+''' functions that the Evaluator's keys type, in any case, with angles in radians. The value is a
+''' Double; text it cannot read, or a result that is not a number, gives Nothing, which the
+''' Evaluator shows as "Invalid Input" (CStr(Double.NaN) would pass its IsNumeric check).
 ''' </summary>
 Public Class clsExpressionParser
     Private strExpr As String
     Private intPos As Integer
 
-    Public Function ParseExpression(ByVal strExpression As String) As Double
+    Public Function ParseExpression(ByVal strExpression As String) As Object
         strExpr = LCase(Replace(strExpression, " ", ""))
         intPos = 0
         Try
             Dim dblValue As Double = ParseSum()
-            If intPos < strExpr.Length Then Return Double.NaN
+            If intPos < strExpr.Length Or Double.IsNaN(dblValue) Then Return Nothing
             Return dblValue
         Catch ex As Exception
-            Return Double.NaN
+            Return Nothing
         End Try
     End Function
 

@@ -24,9 +24,11 @@ Public Class frmMain
         Dim dac1 As New InTheHand.Data.Adoce.AdoceDataAdapter("Select * From tbGroup where GrpDF='0'", con1)
         Dim ds1 As New DataSet("tbl_Category")
         dac1.Fill(ds1, "tbl_Category")
-        cbGroup.DataSource = ds1.Tables("tbl_Category")
+        ' The members are set before the source, so the first group's GID is the value when
+        ' binding selects it, and its calculators are listed at once. lstMain below likewise.
         cbGroup.DisplayMember = "GrpName"
         cbGroup.ValueMember = "GID".ToString
+        cbGroup.DataSource = ds1.Tables("tbl_Category")
     End Sub
 
     Private Sub cbGroup_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbGroup.SelectedIndexChanged
@@ -35,9 +37,9 @@ Public Class frmMain
         Dim dac As New InTheHand.Data.Adoce.AdoceDataAdapter("select * from tbMain where GID='" & Replace(str1, "'", "''") & "'", con1)
         Dim ds As New DataSet("tbl_Category")
         dac.Fill(ds, "tbl_Category")
-        lstMain.DataSource = ds.Tables("tbl_Category")
         lstMain.DisplayMember = "Title"
         lstMain.ValueMember = "ID".ToString()
+        lstMain.DataSource = ds.Tables("tbl_Category")
         cbGroup.Text = "Select a Group"
     End Sub
 

@@ -85,9 +85,9 @@ Public Class frmNew
         Dim dadUnit As New AdoceDataAdapter("select * from tbProperty ", con1)
         Dim ds As New DataSet("tbl_Category")
         dadUnit.Fill(ds, "tbl_Category")
-        Me.cbProperty.DataSource = ds.Tables("tbl_Category")
         Me.cbProperty.DisplayMember = "TypeName"
         Me.cbProperty.ValueMember = CStr("PropId").ToString
+        Me.cbProperty.DataSource = ds.Tables("tbl_Category")
 
 
         cmdNumPad0.Visible = True
@@ -271,7 +271,8 @@ Public Class frmNew
             rec4.Fields(0).Value = CStr(Day(Date.Today) + 10) & CStr(Minute(DateTime.Now) + 10) & CStr(Hour(DateTime.Now) + 10) & CStr(Second(DateTime.Now) + 10)
             rec4.Fields(1).Value = txtUnitValue.Text
             rec4.Fields(4).Value = "0"
-            rec4.Fields(3).Value = CStr(Day(Date.Today) + 10) & CStr(Minute(DateTime.Now) + 10) & CStr(Hour(DateTime.Now) + 10) & CStr(Second(DateTime.Now) + 10)
+            ' The base unit belongs to the property just added.
+            rec4.Fields(3).Value = rec1.Fields(0).Value
             ' The base unit of a new property gets factor 1; units added later in Unit mode get a
             ' factor derived from an existing unit.
             rec4.Fields(2).Value = 1
@@ -284,7 +285,7 @@ Public Class frmNew
             rec5.Fields(0).Value = CStr(Day(Date.Today) + 10) & CStr(Minute(DateTime.Now) + 10) & CStr(Hour(DateTime.Now) + 10) & CStr(Second(DateTime.Now) + 10)
             rec5.Fields(1).Value = txtUnitValue.Text
             rec5.Fields(4).Value = "0"
-            rec5.Fields(3).Value = CStr(Day(Date.Today) + 10) & CStr(Minute(DateTime.Now) + 10) & CStr(Hour(DateTime.Now) + 10) & CStr(Second(DateTime.Now) + 10)
+            rec5.Fields(3).Value = rec1.Fields(0).Value
             rec5.Fields(2).Value = 1
             rec5.Update()
 
@@ -338,8 +339,8 @@ Public Class frmNew
             rec1.Fields(0).Value = CStr(Day(Date.Today) + 10) & CStr(Minute(DateTime.Now) + 10) & CStr(Hour(DateTime.Now) + 10) & CStr(Second(DateTime.Now) + 10)
             rec1.Fields(1).Value = txtValue.Text
             rec1.Fields(4).Value = "0"
-            ' Stores the list position of the selected property.
-            rec1.Fields(3).Value = CStr(cbProperty.SelectedIndex)
+            ' Stores the id of the selected property.
+            rec1.Fields(3).Value = CStr(cbProperty.SelectedValue)
             Dim strProperty As String
             ' Leaving here skips the Update of the tbUnits row started above and the clearing of
             ' the inputs.
@@ -366,7 +367,7 @@ Public Class frmNew
                 rec4.Fields(0).Value = CStr(Day(Date.Today) + 10) & CStr(Minute(DateTime.Now) + 10) & CStr(Hour(DateTime.Now) + 10) & CStr(Second(DateTime.Now) + 10)
                 rec4.Fields(1).Value = txtValue.Text
                 rec4.Fields(4).Value = "0"
-                rec4.Fields(3).Value = CStr(cbProperty.SelectedIndex)
+                rec4.Fields(3).Value = CStr(cbProperty.SelectedValue)
                 ' The user-units row gets the same factor text as the tbUnits row.
                 rec4.Fields(2).Value = dblUnitVal.ToString
                 rec4.Update()

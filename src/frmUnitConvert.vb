@@ -300,18 +300,19 @@ Public Class frmUnitConvert
     End Sub
 
     ''' <summary>
-    ''' Rebinds the property list from tbProperty each time the form gets focus. SelectedValue then
-    ''' returns PropId, which every lookup uses as ua.
+    ''' Binds the property list from tbProperty when the form loads, and again each time the form
+    ''' gets focus (on the desktop the focus goes to one of its controls instead). SelectedValue
+    ''' then returns PropId, which every lookup uses as ua.
     ''' </summary>
-    Private Sub frmUnitConvert_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.GotFocus
+    Private Sub frmUnitConvert_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.GotFocus, MyBase.Load
 
         Dim dp As AdoceDataAdapter
         Dim cds As DataSet = New DataSet("tbl_Category")
         dp = New AdoceDataAdapter("select * from tbProperty", con1)
         dp.Fill(cds, "tbl_Category")
-        Me.cbProperty.DataSource = cds.Tables("tbl_Category")
         Me.cbProperty.DisplayMember = "TypeName"
         Me.cbProperty.ValueMember = "PropId".ToString
+        Me.cbProperty.DataSource = cds.Tables("tbl_Category")
 
     End Sub
 

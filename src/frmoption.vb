@@ -493,9 +493,9 @@ Public Class frmoption
         cmd = New InTheHand.Data.Adoce.AdoceDataAdapter("select * from tbGroup", con1)
         dts = New DataSet("tbl_Category")
         cmd.Fill(dts, "tbl_Category")
-        cbProperty1.DataSource = dts.Tables("tbl_Category")
         cbProperty1.DisplayMember = "GrpName"
         cbProperty1.ValueMember = "GID".ToString()
+        cbProperty1.DataSource = dts.Tables("tbl_Category")
     End Sub
     ''' <summary>
     ''' Property mode hides the combo, and both lists come from tbProperty split on DF. The value
@@ -536,9 +536,9 @@ Public Class frmoption
         cmd = New InTheHand.Data.Adoce.AdoceDataAdapter("Select * From tbProperty", con1)
         dts = New DataSet("tbl_Category")
         cmd.Fill(dts, "tbl_Category")
-        cbProperty1.DataSource = dts.Tables("tbl_Category")
         cbProperty1.DisplayMember = "TypeName"
         cbProperty1.ValueMember = "PropId".ToString()
+        cbProperty1.DataSource = dts.Tables("tbl_Category")
     End Sub
 
     ''' <summary>

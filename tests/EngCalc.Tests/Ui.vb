@@ -38,10 +38,24 @@ Public Module Ui
         Return texts
     End Function
 
+    ''' <summary>Raises a control's Click, as a tap on it does.</summary>
+    Public Sub Tap(ByVal target As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
+    End Sub
+
     ''' <summary>Closes every window the test left open.</summary>
     Public Sub CloseAll()
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             f.Dispose()
         Next
+    End Sub
+End Module
+
+Public Module Launching
+    ''' <summary>Picks group gid and calculator id on the main screen and taps Launch.</summary>
+    Public Sub Launch(ByVal main As frmMain, ByVal gid As Long, ByVal id As Long)
+        main.cbGroup.SelectedValue = gid
+        main.lstMain.SelectedValue = id
+        main.cmdLaunch.PerformClick()
     End Sub
 End Module

@@ -1,0 +1,26 @@
+Public Class OhmsLawTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub TwoValuesGiveTheOtherTwoAndSaveWritesThem()
+        Launch(StartTrial(), 1, 231)
+        Dim ohm As frmOhmsLaw = Shown(Of frmOhmsLaw)()
+        ohm.txtValues1.Text = "12"
+        Assert.Equal({"You need atleast two inputs"}, Messages(Sub() ohm.MenuItem1.PerformClick()))
+        ohm.txtValues2.Text = "2"
+        ohm.MenuItem1.PerformClick()
+        Assert.Equal("6", ohm.txtValues3.Text)
+        Assert.Equal("24", ohm.txtValues4.Text)
+        Dim file As String = Messages(Sub() ohm.MenuItem2.PerformClick()).Single().Substring("File Saved As ".Length)
+        Try
+            Assert.Equal(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), IO.Path.GetDirectoryName(file))
+            Assert.Contains(ohm.lblvalues3.Text & " = 6", IO.File.ReadAllText(file))
+        Finally
+            IO.File.Delete(file)
+        End Try
+    End Sub
+End Class
