@@ -1,9 +1,5 @@
 Public Class EvaluatorTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseAll()
-    End Sub
+    Inherits WindowTest
 
     Private Function OpenEvaluator() As frmMxCalc
         StartTrial().MenuItem1.PerformClick()

@@ -1,9 +1,5 @@
 Public Class FormulaTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseAll()
-    End Sub
+    Inherits WindowTest
 
     Private Function OpenThreePhasePower() As frmFormulaDisp1
         Launch(StartTrial(), 1, 303)

@@ -1,9 +1,5 @@
 Public Class LicenceTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseAll()
-    End Sub
+    Inherits WindowTest
 
     <Fact>
     Public Sub FreshTrialShowsSerialAndEvaluateOpensMainScreen()
@@ -19,11 +15,7 @@ Public Class LicenceTests
 End Class
 
 Public Class LicenceRuleTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseAll()
-    End Sub
+    Inherits WindowTest
 
     <Fact>
     Public Sub EvaluateRefusesOnceTheAllowedUsesAreSpent()

@@ -1,9 +1,5 @@
 Public Class MainScreenTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseAll()
-    End Sub
+    Inherits WindowTest
 
     <Fact>
     Public Sub PickingAGroupListsItsCalculatorsAndPickingOneShowsItsTitle()

@@ -1,9 +1,5 @@
 Public Class NewAndOptionsTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseAll()
-    End Sub
+    Inherits WindowTest
 
     <Fact>
     Public Sub NewUnitByFactorJoinsItsPropertyInTheConverter()

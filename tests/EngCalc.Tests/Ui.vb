@@ -59,3 +59,12 @@ Public Module Launching
         main.cmdLaunch.PerformClick()
     End Sub
 End Module
+
+''' <summary>Base of the tests that open windows: each test's windows are closed after it.</summary>
+Public MustInherit Class WindowTest
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+End Class

@@ -1,9 +1,5 @@
 Public Class UnitConverterTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseAll()
-    End Sub
+    Inherits WindowTest
 
     Private Function Convert(ByVal prop As Long, ByVal input As String, ByVal unitFrom As String, ByVal unitTo As String) As frmUnitConvert
         StartTrial().MenuItem11.PerformClick()
