@@ -124,7 +124,7 @@ Module Module2
     Public ID, ProdID, ProdName, ProdCode As String
     Public Function fact(ByVal MUN As Long)
         On Error Resume Next
-        Dim result As Integer
+        Dim result As Double
         If MUN < 0 Or MUN = 0 Then
             MsgBox("Illegal  Negative Factorial", 16, "EngCalc - CYVELOR Tech")
             fact = MUN

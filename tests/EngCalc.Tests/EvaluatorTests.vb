@@ -48,6 +48,7 @@ Public Class ExpressionParserTests
         Assert.Equal(1.0, CDbl(parser.ParseExpression("log(2.71828182845904)")), 12)
         Assert.Equal(0.5, CDbl(parser.ParseExpression("tanH(asinh(sinh(0.5493061443)))")), 9)
         Assert.Equal(120.0, CDbl(parser.ParseExpression("fact(5)")))
+        Assert.Equal(6227020800.0, CDbl(parser.ParseExpression("fact(13)")))
         Assert.Equal(1.5E+25, CDbl(parser.ParseExpression("1.5E+25")))
         For Each unreadable In {"2+*3", "foo(2)", "(2", "2)", "sqrt(-1)", ""}
             Assert.Null(parser.ParseExpression(unreadable))
