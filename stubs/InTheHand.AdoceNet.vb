@@ -135,22 +135,23 @@ Namespace Global.InTheHand.AdoceNet
 
         Public Sub Update()
             Dim names As New List(Of String)
+            Dim params As New List(Of String)
+            Dim assignments As New List(Of String)
             Using cmd As New SqliteCommand()
                 cmd.Connection = conn.Sqlite
                 For i As Integer = 0 To columns.Count - 1
                     If Changed(i) Then
                         names.Add(columns(i))
+                        params.Add("@p" & i)
+                        assignments.Add(columns(i) & "=@p" & i)
                         cmd.Parameters.Add(New SqliteParameter("@p" & i, Row(i)))
                     End If
                 Next
                 If names.Count = 0 Then Return
                 If adding Then
-                    cmd.CommandText = "INSERT INTO " & table & " (" & String.Join(",", names.ToArray()) & ") VALUES (@p" & _
-                        String.Join(",@p", names.ConvertAll(Function(n) CStr(columns.IndexOf(n))).ToArray()) & ")"
+                    cmd.CommandText = "INSERT INTO " & table & " (" & String.Join(",", names.ToArray()) & ") VALUES (" & String.Join(",", params.ToArray()) & ")"
                 Else
-                    cmd.CommandText = "UPDATE " & table & " SET " & _
-                        String.Join(",", names.ConvertAll(Function(n) n & "=@p" & columns.IndexOf(n)).ToArray()) & _
-                        " WHERE " & columns(0) & "=@key"
+                    cmd.CommandText = "UPDATE " & table & " SET " & String.Join(",", assignments.ToArray()) & " WHERE " & columns(0) & "=@key"
                     cmd.Parameters.Add(New SqliteParameter("@key", keys(position)))
                 End If
                 cmd.ExecuteNonQuery()
