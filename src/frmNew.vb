@@ -20,7 +20,6 @@ Public Class frmNew
     End Sub
 
     Dim strID As String
-    Dim strformName As String
     Dim strPropID As String
     Dim dblUnitVal As Double
 
