@@ -5,7 +5,7 @@ Public Class frmUnitConvert
 
     Inherits System.Windows.Forms.Form
 
-    Private Sub cbProperty_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbProperty.SelectedIndexChanged
+    Private Sub cbProperty_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbProperty.SelectedIndexChanged, cbProperty.SelectionChangeCommitted
         Dim ua As String
         ua = cbProperty.SelectedValue.ToString
         Module2.rec1 = New InTheHand.AdoceNet.Recordset

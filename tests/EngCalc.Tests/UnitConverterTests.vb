@@ -5,6 +5,8 @@ Public Class UnitConverterTests
         StartTrial().MenuItem11.PerformClick()
         Dim conv As frmUnitConvert = Shown(Of frmUnitConvert)()
         conv.cbProperty.SelectedValue = prop
+        ' The user's pick from the list also commits it, even when it is the selected entry already.
+        GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(conv.cbProperty, {EventArgs.Empty})
         conv.lstUnitFrm.SelectedItem = unitFrom
         conv.lstUnitTo.SelectedItem = unitTo
         conv.txtInput.Text = input
@@ -21,11 +23,12 @@ Public Class UnitConverterTests
 
     <Fact>
     Public Sub FactorUnitsConvertBothWaysAndInputMustBeANumber()
-        Assert.Equal({"Invalid Input"}, Messages(Sub() Convert(1002, "2.5.", "Hectare", "Square meter")))
-        Dim conv As frmUnitConvert = Convert(1002, "2.5", "Hectare", "Square meter")
-        Assert.Equal(25000.0, CDbl(conv.txtOutput.Text), 3)
+        Assert.Equal({"Invalid Input"}, Messages(Sub() Convert(1001, "26.2.", "Mile", "Kilometer")))
+        Dim conv As frmUnitConvert = Nothing
+        Assert.Empty(Messages(Sub() conv = Convert(1001, "26.2", "Mile", "Kilometer")))
+        Assert.Equal(42.16481, CDbl(conv.txtOutput.Text), 4)
         conv.MenuItem2.PerformClick()
-        Assert.Equal("Square meter", conv.lstUnitFrm.SelectedItem)
-        Assert.Equal(0.00025, CDbl(conv.txtOutput.Text), 8)
+        Assert.Equal("Kilometer", conv.lstUnitFrm.SelectedItem)
+        Assert.Equal(16.27993, CDbl(conv.txtOutput.Text), 4)
     End Sub
 End Class
