@@ -1,9 +1,10 @@
 ''' <summary>
 ''' Reads an expression such as "sqrt(16)+2^3" or "3*-2" and returns its value. It knows numbers,
 ''' + - * / ^ (^ binds tightest and to the right), brackets, a sign before any operand, and the
-''' functions that the Evaluator's keys type, in any case, with angles in radians. The value is a
-''' Double; text it cannot read, or a result that is not a number, gives Nothing, which the
-''' Evaluator shows as "Invalid Input" (CStr(Double.NaN) would pass its IsNumeric check).
+''' functions that the Evaluator's keys type, in any case, with angles in radians (an inverse
+''' function's name ending in d gives degrees, in g grads). The value is a Double; text it cannot
+''' read, or a result that is not a number, gives Nothing, which the Evaluator shows as "Invalid
+''' Input" (CStr(Double.NaN) would pass its IsNumeric check).
 ''' </summary>
 Public Class clsExpressionParser
     Private strExpr As String
@@ -119,9 +120,11 @@ Public Class clsExpressionParser
             Case "csc" : Return 1 / Math.Sin(x)
             Case "asin" : Return Math.Asin(x)
             Case "acos" : Return Math.Acos(x)
-            Case "atan" : Return Math.Atan(x)
+            Case "atan", "atn" : Return Math.Atan(x)
             Case "acot" : Return Math.PI / 2 - Math.Atan(x)
             Case "acsc" : Return Math.Asin(1 / x)
+            Case "asind", "acosd", "atnd", "acotd", "acscd" : Return CallFunction(strName.TrimEnd("d"c), x) * 180 / Math.PI
+            Case "asing", "acosg", "atng", "acotg", "acscg" : Return CallFunction(strName.TrimEnd("g"c), x) * 200 / Math.PI
             Case "sinh" : Return Math.Sinh(x)
             Case "cosh" : Return Math.Cosh(x)
             Case "tanh" : Return Math.Tanh(x)

@@ -11,7 +11,7 @@ Partial Public Class frmMxCalc
     End Sub
 
     ''' <summary>
-    ''' Evaluation parses txtVal.Text, the display form, not strFunc.
+    ''' Evaluation parses strFunc, the form that carries the angle mode, not the display form.
     ''' </summary>
     Dim MyParser As New clsExpressionParser
     Dim strVal As String
@@ -41,7 +41,8 @@ Partial Public Class frmMxCalc
     ''' <summary>
     ''' Parallel form of the expression, built key by key beside txtVal.Text. Forward trig keys add
     ''' an angle conversion here that the display does not show. It is saved to lstBack on each
-    ''' evaluation.
+    ''' evaluation, and = evaluates it. A keyboard edit of the display, and a value that the display
+    ''' takes whole (a result, MR, %, 1/x), make it the display text.
     ''' </summary>
     Dim strFunc As String
     ''' <summary>
@@ -347,12 +348,13 @@ Partial Public Class frmMxCalc
         End If
         ' The result is shown only if it reads as a number; any other parser output becomes
         ' "Invalid Input".
-        strVal = CStr(MyParser.ParseExpression(txtVal.Text))
+        strVal = CStr(MyParser.ParseExpression(strFunc))
         If (IsNumeric(strVal)) Then
             txtVal.Text = strVal
         Else
             txtVal.Text = "Invalid Input"
         End If
+        strFunc = txtVal.Text
 
         If Err.Number > 0 Then
             MsgBox("invalid Evaluation", MsgBoxStyle.Critical, "MxCalc - Northwind Apps")
@@ -399,6 +401,7 @@ Partial Public Class frmMxCalc
     Private Sub cmdPercent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPercent.Click
         Call cmdEqualTo_Click(sender, e)
         txtVal.Text = CDbl(txtVal.Text) / 100
+        strFunc = txtVal.Text
     End Sub
 
     Private Sub cmdClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClear.Click
@@ -444,6 +447,7 @@ Partial Public Class frmMxCalc
             ' Any conversion or evaluation failure leaves "Error" in the display.
             txtVal.Text = "Error"
         End Try
+        strFunc = txtVal.Text
     End Sub
 
     ''' <summary>
@@ -472,6 +476,7 @@ Partial Public Class frmMxCalc
 
     Private Sub cmdMemoryRecall_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdMemoryRecall.Click
         txtVal.Text = strmem
+        strFunc = strmem
     End Sub
 
     ''' <summary>
@@ -1037,7 +1042,10 @@ Partial Public Class frmMxCalc
     End Sub
 
     Private Sub txtVal_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtVal.TextChanged
-
+        If txtVal.Modified Then
+            strFunc = txtVal.Text
+            txtVal.Modified = False
+        End If
     End Sub
 
     Private Sub MainMenu1_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MainMenu1.Disposed

@@ -18,6 +18,12 @@ Public Class EvaluatorTests
             key.PerformClick()
         Next
         Assert.Equal("12", calc.txtVal.Text)
+        calc.cmdClear.PerformClick()
+        calc.MenuItem2.PerformClick()
+        For Each key In {calc.cmd10, calc.cmd9, calc.cmd0, calc.cmdBracketClose, calc.cmdEqualTo}
+            key.PerformClick()
+        Next
+        Assert.Equal("1", calc.txtVal.Text)
     End Sub
 
     <Fact>
