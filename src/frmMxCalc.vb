@@ -23,7 +23,8 @@ Partial Public Class frmMxCalc
     Dim OpenBracketsNo As Integer
     Dim CloseBracketsNo As Integer
     ''' <summary>
-    ''' Holds indices 0 to 100, one character of the expression per slot, filled by BracketChecker.
+    ''' One character of the expression per slot, filled by BracketChecker, which sizes it to the
+    ''' expression.
     ''' </summary>
     Dim ExpString(100) As String
     Dim RegString As String
@@ -400,8 +401,11 @@ Partial Public Class frmMxCalc
     ''' </summary>
     Private Sub cmdPercent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPercent.Click
         Call cmdEqualTo_Click(sender, e)
-        txtVal.Text = CDbl(txtVal.Text) / 100
-        strFunc = txtVal.Text
+        ' An empty display, unbalanced brackets or "Invalid Input" leave no number to divide.
+        If IsNumeric(txtVal.Text) Then
+            txtVal.Text = CDbl(txtVal.Text) / 100
+            strFunc = txtVal.Text
+        End If
     End Sub
 
     Private Sub cmdClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClear.Click
@@ -1002,6 +1006,7 @@ Partial Public Class frmMxCalc
         Next
 
         ' Copies the expression into ExpString one character per slot, starting at index 0.
+        ReDim ExpString(ExpLen)
         counter = 1
         ArySub = 0
         While counter <= ExpLen

@@ -52,8 +52,9 @@ Public Class frmOhmsLaw
         bytCntrIndex1 = 1
         Dim ValidKeys As String
         ValidKeys = "0123456789.-"
+        KeyAscii = Asc(e.KeyChar)
         If KeyAscii > 26 Then
-            If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then KeyAscii = 0
+            If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then e.Handled = True
         End If
     End Sub
 
@@ -67,6 +68,17 @@ Public Class frmOhmsLaw
         ValidKeys = "0123456789.-"
         If KeyAscii > 26 Then
             If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then KeyAscii = 0
+        End If
+    End Sub
+
+    Private Sub txtValues2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues2.KeyPress
+        ' Disallow characters not in list.
+        bytCntrIndex1 = 2
+        Dim ValidKeys As String
+        ValidKeys = "0123456789.-"
+        KeyAscii = Asc(e.KeyChar)
+        If KeyAscii > 26 Then
+            If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then e.Handled = True
         End If
     End Sub
 
@@ -86,8 +98,9 @@ Public Class frmOhmsLaw
         bytCntrIndex1 = 3
         Dim ValidKeys As String
         ValidKeys = "0123456789.-"
+        KeyAscii = Asc(e.KeyChar)
         If KeyAscii > 26 Then
-            If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then KeyAscii = 0
+            If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then e.Handled = True
         End If
     End Sub
 
@@ -107,8 +120,9 @@ Public Class frmOhmsLaw
         bytCntrIndex1 = 4
         Dim ValidKeys As String
         ValidKeys = "0123456789.-"
+        KeyAscii = Asc(e.KeyChar)
         If KeyAscii > 26 Then
-            If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then KeyAscii = 0
+            If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then e.Handled = True
         End If
     End Sub
 
@@ -205,12 +219,12 @@ Public Class frmOhmsLaw
             MsgBox("You cannot have more than two inputs", MsgBoxStyle.Information, "EngCalc - CYVELOR Tech")
         Else
 
-            ' Only non-blank boxes are parsed. A blank box leaves its variable at its last value,
-            ' and the matching branch below then overwrites it.
-            If Trim(Me.txtValues1.Text) <> "" Then E = CDbl(Trim(Me.txtValues1.Text))
-            If Trim(Me.txtValues2.Text) <> "" Then I = CDbl(Trim(Me.txtValues2.Text))
-            If Trim(Me.txtValues3.Text) <> "" Then R = CDbl(Trim(Me.txtValues3.Text))
-            If Trim(Me.txtValues4.Text) <> "" Then W = CDbl(Trim(Me.txtValues4.Text))
+            ' Only numeric boxes are parsed. A blank or non-numeric box leaves its variable at its
+            ' last value, and the matching branch below then overwrites it.
+            If IsNumeric(Me.txtValues1.Text) Then E = CDbl(Trim(Me.txtValues1.Text))
+            If IsNumeric(Me.txtValues2.Text) Then I = CDbl(Trim(Me.txtValues2.Text))
+            If IsNumeric(Me.txtValues3.Text) Then R = CDbl(Trim(Me.txtValues3.Text))
+            If IsNumeric(Me.txtValues4.Text) Then W = CDbl(Trim(Me.txtValues4.Text))
 
             ' Exactly one branch matches. With E = 12 and I = 2 this gives W = 24 and R = 6. These
             ' are Double values, so a zero divisor puts Infinity or NaN in the box instead of

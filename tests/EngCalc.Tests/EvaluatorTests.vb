@@ -35,6 +35,9 @@ Public Class EvaluatorTests
         calc.txtVal.Text = "2+*3"
         calc.cmdEqualTo.PerformClick()
         Assert.Equal("Invalid Input", calc.txtVal.Text)
+        ' % has no number to divide then, and leaves the display as it is.
+        calc.cmdPercent.PerformClick()
+        Assert.Equal("Invalid Input", calc.txtVal.Text)
     End Sub
 End Class
 

@@ -19,4 +19,20 @@ Public Class OhmsLawTests
             IO.File.Delete(file)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub LettersAreRefusedAndAreLeftOutOfTheCalculation()
+        Launch(StartTrial(), 1, 231)
+        Dim ohm As frmOhmsLaw = Shown(Of frmOhmsLaw)()
+        For Each box In {ohm.txtValues1, ohm.txtValues2, ohm.txtValues3, ohm.txtValues4}
+            Assert.True(KeyPress(box, "a"c))
+            Assert.False(KeyPress(box, "7"c))
+        Next
+        ohm.txtValues1.Text = "12"
+        ohm.txtValues2.Text = "2"
+        ohm.txtValues3.Text = "abc"
+        ohm.MenuItem1.PerformClick()
+        Assert.Equal("6", ohm.txtValues3.Text)
+        Assert.Equal("24", ohm.txtValues4.Text)
+    End Sub
 End Class

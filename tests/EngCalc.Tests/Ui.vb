@@ -43,6 +43,13 @@ Public Module Ui
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Raises a box's KeyPress, as typing a character does; returns whether the box refused it.</summary>
+    Public Function KeyPress(ByVal box As Control, ByVal typed As Char) As Boolean
+        Dim args As New KeyPressEventArgs(typed)
+        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {args})
+        Return args.Handled
+    End Function
+
     ''' <summary>Closes every window the test left open.</summary>
     Public Sub CloseAll()
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
