@@ -117,6 +117,7 @@ Public Class frmMain
                 Case "101"
                     Dim f1011 As New PropNEMAStandard
                     f1011.Show()
+                    Exit Try
             End Select
 
 
@@ -138,6 +139,7 @@ Public Class frmMain
             rec1.Open("select * from tbMain where ID =  '" & Replace(value, "'", "''") & "'", con)
 
             strUnitsCSV = rec1.Fields(37).Value
+            rec1.Close()
 
 
             Dim intNextValue1 As Integer
@@ -165,8 +167,8 @@ Public Class frmMain
                         tempvv = ""
                     Else
 
-                        ' A non-numeric token throws here. The Catch below discards the error and
-                        ' no formula form is shown.
+                        ' A non-numeric token throws here. The Catch below shows the error and no
+                        ' formula form is shown.
                         arrUnitID(z) = CLng(tempvv)
 
                         rec2 = New InTheHand.AdoceNet.Recordset
@@ -176,6 +178,7 @@ Public Class frmMain
 
                         ' Field 1 is UName, following the column order in the select.
                         arrUnitName(z) = rec2.Fields(1).Value
+                        rec2.Close()
 
                         z += 1
                         intNextValue1 += 1
@@ -314,7 +317,7 @@ ii:         If rec3.Fields(6).Value.ToString = Nothing Then GoTo ii1
 
 ii1:        If rec3.Fields(7).Value.ToString = Nothing Then GoTo ii2
             If Len(Trim(rec3.Fields(7).Value)) > 25 And Len(Trim(rec3.Fields(7).Value)) < 50 Then
-                f1.lblValues1.Height = 28
+                f1.lblValues3.Height = 28
             End If
             f1.lblValues3.Text = rec3.Fields(7).Value & " (" & arrUnitName(2) & ")"
             f1.lblValues3.Visible = True
@@ -322,7 +325,7 @@ ii1:        If rec3.Fields(7).Value.ToString = Nothing Then GoTo ii2
 
 ii2:        If rec3.Fields(8).Value.ToString = Nothing Then GoTo ii3
             If Len(Trim(rec3.Fields(8).Value)) > 25 And Len(Trim(rec3.Fields(8).Value)) < 50 Then
-                f1.lblValues1.Height = 28
+                f1.lblValues4.Height = 28
             End If
             f1.lblValues4.Text = rec3.Fields(8).Value & " (" & arrUnitName(3) & ")"
             f1.lblValues4.Visible = True
@@ -330,7 +333,7 @@ ii2:        If rec3.Fields(8).Value.ToString = Nothing Then GoTo ii3
 
 ii3:        If rec3.Fields(9).Value.ToString = Nothing Then GoTo ii4
             If Len(Trim(rec3.Fields(9).Value)) > 25 And Len(Trim(rec3.Fields(9).Value)) < 50 Then
-                f1.lblValues1.Height = 28
+                f1.lblValues5.Height = 28
             End If
             f1.lblValues5.Text = rec3.Fields(9).Value & " (" & arrUnitName(4) & ")"
             f1.lblValues5.Visible = True
@@ -344,7 +347,7 @@ ii4:        If rec3.Fields(10).Value.ToString = Nothing Then GoTo ii5
 
 ii5:        If rec3.Fields(11).Value.ToString = Nothing Then GoTo ii6
             If Len(Trim(rec3.Fields(11).Value)) > 25 And Len(Trim(rec3.Fields(11).Value)) < 50 Then
-                f1.lblValues1.Height = 28
+                f1.lblValues7.Height = 28
             End If
             f1.lblValues7.Text = rec3.Fields(11).Value & " (" & arrUnitName(6) & ")"
             f1.lblValues7.Visible = True
@@ -352,7 +355,7 @@ ii5:        If rec3.Fields(11).Value.ToString = Nothing Then GoTo ii6
 
 ii6:        If rec3.Fields(12).Value.ToString = Nothing Then GoTo ii7
             If Len(Trim(rec3.Fields(12).Value)) > 25 And Len(Trim(rec3.Fields(12).Value)) < 50 Then
-                f1.lblValues1.Height = 28
+                f1.lblValues8.Height = 28
             End If
             f1.lblValues8.Text = rec3.Fields(12).Value & " (" & arrUnitName(7) & ")"
             f1.lblValues8.Visible = True
@@ -405,9 +408,14 @@ ii15:       For z = 0 To 16
                 arrUnitName(z) = Nothing
                 arrUnitID(z) = Nothing
             Next
+            rec3.Close()
 
         Catch ex2 As Exception
-
+            ' The calculator's row could not be read: say so, and leave no unit behind for the next
+            ' launch.
+            MsgBox(ex2.Message, MsgBoxStyle.Critical, "EngCalc - CYVELOR Tech")
+            Array.Clear(arrUnitName, 0, arrUnitName.Length)
+            Array.Clear(arrUnitID, 0, arrUnitID.Length)
         End Try
 
     End Sub
@@ -428,7 +436,6 @@ ii15:       For z = 0 To 16
 
         End If
         'Determines if the *.mdb file already exists.
-        n = Len(sFileName)
 
         If Err.Number <> 0 Or n = 0 Then
             FileExists = False

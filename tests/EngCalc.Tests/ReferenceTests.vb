@@ -12,7 +12,9 @@ Public Class ReferenceTests
             {211, GetType(FrmSteelShape)}}
         For Each screen In screens
             Dim gid As Long = If(screen.Key >= 220 And screen.Key < 230, 2, If(screen.Key >= 230 Or screen.Key = 101, 1, 8))
-            Launch(main, gid, screen.Key)
+            ' Only the screen opens: no formula form is built after it, and no error is shown.
+            Assert.Empty(Messages(Sub() Launch(main, gid, screen.Key)))
+            Assert.Null(Shown(Of frmFormulaDisp1)())
             Dim opened As Form = Application.OpenForms(Application.OpenForms.Count - 1)
             Assert.IsType(screen.Value, opened)
             opened.Dispose()
