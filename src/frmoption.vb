@@ -119,6 +119,8 @@ Public Class frmoption
     Private Sub cmdHideSel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHideSel.Click
         Dim c As Integer
         c = 0
+        ' An empty list has no selected item, and there is nothing to move.
+        If (controll = 0 And lst1.SelectedValue Is Nothing) Or (controll = 1 And lst2.SelectedValue Is Nothing) Then Exit Sub
         If controll = 0 Then
             lblDisplay.Text = lst2.Text
 
@@ -135,8 +137,6 @@ Public Class frmoption
             If controll = 0 Then
 
                 Dim fieldvalue As String
-                ' With an empty list or no selected item, SelectedValue is Nothing and ToString
-                ' raises NullReferenceException before anything is written.
                 fieldvalue = lst1.SelectedValue.ToString
                 rec1 = New InTheHand.AdoceNet.Recordset
                 ' Updates go through con, while the lists are read through con1.
@@ -236,8 +236,7 @@ Public Class frmoption
     End Sub
 
     ''' <summary>
-    ''' The Else branch sets every row of the current table to "1". The controll = 0 branch writes a
-    ''' single row only.
+    ''' Sets every row of the current table to "1", whichever list was clicked last.
     ''' </summary>
     Private Sub cmdHideAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHideAll.Click
         If controll = 0 Then
@@ -250,16 +249,15 @@ Public Class frmoption
 
         If bytflgIndex = 2 Then
             If controll = 0 Then
-                Dim fieldvalue As String
-                fieldvalue = lst1.SelectedValue.ToString
                 rec1 = New InTheHand.AdoceNet.Recordset
-                rec1.Open("select * from tbGroup where GID='" & fieldvalue & "'", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
-                rec1.Fields(5).Value = "0"
-                rec1.Update()
+                rec1.Open("select * from tbGroup ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
+                While rec1.EOF = False
+                    rec1.Fields(5).Value = "1"
+                    rec1.Update()
+                    rec1.MoveNext()
+                End While
                 rec1.Close()
             Else
-                Dim fieldvalue As String
-                fieldvalue = lst2.SelectedValue.ToString
                 rec1 = New InTheHand.AdoceNet.Recordset
                 ' With no where clause the loop visits every row, saving each one before MoveNext.
                 ' On an empty table EOF is already true and nothing is written.
@@ -278,16 +276,15 @@ Public Class frmoption
 
         If bytflgIndex = 1 Then
             If controll = 0 Then
-                Dim fieldvalue As String
-                fieldvalue = lst1.SelectedValue.ToString
                 rec1 = New InTheHand.AdoceNet.Recordset
-                rec1.Open("select * from tbMain where ID='" & fieldvalue & "'", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
-                rec1.Fields(47).Value = "0"
-                rec1.Update()
+                rec1.Open("select * from tbMain ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
+                While rec1.EOF = False
+                    rec1.Fields(47).Value = "1"
+                    rec1.Update()
+                    rec1.MoveNext()
+                End While
                 rec1.Close()
             Else
-                Dim fieldvalue As String
-                fieldvalue = lst2.SelectedValue.ToString
                 rec1 = New InTheHand.AdoceNet.Recordset
                 ' This covers all of tbMain, so formulas in every group change, not only those of
                 ' the group shown in the combo.
@@ -304,16 +301,15 @@ Public Class frmoption
 
         If bytflgIndex = 3 Then
             If controll = 0 Then
-                Dim fieldvalue As String
-                fieldvalue = lst1.SelectedValue.ToString
                 rec1 = New InTheHand.AdoceNet.Recordset
-                rec1.Open("select * from tbProperty where PropID='" & fieldvalue & "'", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
-                rec1.Fields(2).Value = "0"
-                rec1.Update()
+                rec1.Open("select * from tbProperty ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
+                While rec1.EOF = False
+                    rec1.Fields(2).Value = "1"
+                    rec1.Update()
+                    rec1.MoveNext()
+                End While
                 rec1.Close()
             Else
-                Dim fieldvalue As String
-                fieldvalue = lst2.SelectedValue.ToString
                 rec1 = New InTheHand.AdoceNet.Recordset
                 rec1.Open("select * from tbProperty ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
                 While rec1.EOF = False
@@ -328,16 +324,15 @@ Public Class frmoption
 
         If bytflgIndex = 0 Then
             If controll = 0 Then
-                Dim fieldvalue As String
-                fieldvalue = lst1.SelectedValue.ToString
                 rec1 = New InTheHand.AdoceNet.Recordset
-                rec1.Open("select * from tbUnits where UID='" & fieldvalue & "'", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
-                rec1.Fields(4).Value = "0"
-                rec1.Update()
+                rec1.Open("select * from tbUnits ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
+                While rec1.EOF = False
+                    rec1.Fields(4).Value = "1"
+                    rec1.Update()
+                    rec1.MoveNext()
+                End While
                 rec1.Close()
             Else
-                Dim fieldvalue As String
-                fieldvalue = lst2.SelectedValue.ToString
                 rec1 = New InTheHand.AdoceNet.Recordset
                 ' All units of every property change, not only those of the property in the combo.
                 rec1.Open("select * from tbUnits ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
@@ -354,8 +349,8 @@ Public Class frmoption
     End Sub
 
     ''' <summary>
-    ''' The Else branch sets every row of the current table to "0", returning all of them to the
-    ''' Show list.
+    ''' Sets every row of the current table to "0", whichever list was clicked last, returning all of
+    ''' them to the Show list.
     ''' </summary>
     Private Sub cmdShowAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdShowAll.Click
         If controll = 0 Then
@@ -367,17 +362,15 @@ Public Class frmoption
         End If
         If bytflgIndex = 2 Then
             If controll = 0 Then
-                Dim fieldvalue As String
-                fieldvalue = lst1.SelectedValue.ToString
                 rec1 = New InTheHand.AdoceNet.Recordset
-                rec1.Open("select * from tbGroup where GID='" & fieldvalue & "'", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
-
-                rec1.Fields(5).Value = "1"
-                rec1.Update()
+                rec1.Open("select * from tbGroup ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
+                While rec1.EOF = False
+                    rec1.Fields(5).Value = "0"
+                    rec1.Update()
+                    rec1.MoveNext()
+                End While
                 rec1.Close()
             Else
-                Dim fieldvalue As String
-                fieldvalue = lst2.SelectedValue.ToString
                 rec1 = New InTheHand.AdoceNet.Recordset
                 ' Visits every row. An empty table leaves the loop at once.
                 rec1.Open("select * from tbGroup ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
@@ -395,17 +388,15 @@ Public Class frmoption
         If bytflgIndex = 1 Then
 
             If controll = 0 Then
-                Dim fieldvalue As String
-                fieldvalue = lst1.SelectedValue.ToString
                 rec1 = New InTheHand.AdoceNet.Recordset
-                rec1.Open("select * from tbMain where ID='" & fieldvalue & "'", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
-                rec1.Fields(47).Value = "1"
-                rec1.Update()
+                rec1.Open("select * from tbMain ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
+                While rec1.EOF = False
+                    rec1.Fields(47).Value = "0"
+                    rec1.Update()
+                    rec1.MoveNext()
+                End While
                 rec1.Close()
             Else
-
-                Dim fieldvalue As String
-                fieldvalue = lst2.SelectedValue.ToString
                 rec1 = New InTheHand.AdoceNet.Recordset
                 ' Resets the flag on formulas in every group, not only the selected one.
                 rec1.Open("select * from tbMain ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
@@ -421,17 +412,15 @@ Public Class frmoption
 
         If bytflgIndex = 3 Then
             If controll = 0 Then
-                Dim fieldvalue As String
-                fieldvalue = lst1.SelectedValue.ToString
                 rec1 = New InTheHand.AdoceNet.Recordset
-                rec1.Open("select * from tbProperty where PropID='" & fieldvalue & "'", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
-
-                rec1.Fields(2).Value = "1"
-                rec1.Update()
+                rec1.Open("select * from tbProperty ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
+                While rec1.EOF = False
+                    rec1.Fields(2).Value = "0"
+                    rec1.Update()
+                    rec1.MoveNext()
+                End While
                 rec1.Close()
             Else
-                Dim fieldvalue As String
-                fieldvalue = lst2.SelectedValue.ToString
                 rec1 = New InTheHand.AdoceNet.Recordset
                 rec1.Open("select * from tbProperty ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
                 While rec1.EOF = False
@@ -446,16 +435,15 @@ Public Class frmoption
 
         If bytflgIndex = 0 Then
             If controll = 0 Then
-                Dim fieldvalue As String
-                fieldvalue = lst1.SelectedValue.ToString
                 rec1 = New InTheHand.AdoceNet.Recordset
-                rec1.Open("select * from tbUnits where UID='" & fieldvalue & "'", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
-                rec1.Fields(4).Value = "1"
-                rec1.Update()
+                rec1.Open("select * from tbUnits ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
+                While rec1.EOF = False
+                    rec1.Fields(4).Value = "0"
+                    rec1.Update()
+                    rec1.MoveNext()
+                End While
                 rec1.Close()
             Else
-                Dim fieldvalue As String
-                fieldvalue = lst2.SelectedValue.ToString
                 rec1 = New InTheHand.AdoceNet.Recordset
                 ' Resets the flag on units of every property.
                 rec1.Open("select * from tbUnits ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
@@ -482,6 +470,8 @@ Public Class frmoption
     Private Sub rbutFormula_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbutFormula.CheckedChanged
         Dim cmd As InTheHand.Data.Adoce.AdoceDataAdapter
         Dim dts As DataSet
+        ' Unchecking, when another mode is chosen, raises this too.
+        If rbutFormula.Checked = False Then Exit Sub
         bytflgIndex = 1
         cbProperty1.Visible = True
 
@@ -529,6 +519,7 @@ Public Class frmoption
 
         Dim cmd As InTheHand.Data.Adoce.AdoceDataAdapter
         Dim dts As DataSet
+        If rbutUnit.Checked = False Then Exit Sub
         bytflgIndex = 0
         cbProperty1.Visible = True
 
@@ -580,6 +571,8 @@ Public Class frmoption
     ''' controll and not by the arrow on the button.
     ''' </summary>
     Private Sub cmdShowSel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdShowSel.Click
+        ' An empty list has no selected item, and there is nothing to move.
+        If (controll = 0 And lst1.SelectedValue Is Nothing) Or (controll = 1 And lst2.SelectedValue Is Nothing) Then Exit Sub
         If controll = 0 Then
             lblDisplay.Text = lst2.Text
 

@@ -54,4 +54,27 @@ Public Class NewAndOptionsTests
         opts.cmdShowSel.PerformClick()
         Assert.Contains("Fluids and Thermal", opts.lst1.Items.Cast(Of DataRowView)().Select(Function(r) CStr(r("GrpName"))))
     End Sub
+
+    <Fact>
+    Public Sub HideAllAndShowAllMoveEveryGroupWhicheverListWasClickedLast()
+        StartTrial().MenuItem10.PerformClick()
+        Dim opts As frmoption = Shown(Of frmoption)()
+        ' No list clicked yet: the buttons act as after a click in the Show list.
+        opts.cmdHideAll.PerformClick()
+        Assert.Equal(0, opts.lst1.Items.Count)
+        opts.cmdShowAll.PerformClick()
+        Assert.Equal(0, opts.lst2.Items.Count)
+        ' The Hide list is empty now; with it clicked, Hide Sel has nothing to move.
+        Tap(opts.lst2)
+        opts.cmdHideSel.PerformClick()
+        opts.cmdHideAll.PerformClick()
+        Assert.Equal(0, opts.lst1.Items.Count)
+        opts.cmdShowAll.PerformClick()
+        Assert.Equal(0, opts.lst2.Items.Count)
+        ' Structural goes back to the Hide list, where the shipped database has it.
+        opts.lst1.SelectedValue = 3L
+        Tap(opts.lst1)
+        opts.cmdHideSel.PerformClick()
+        Assert.Equal({"Structural"}, opts.lst2.Items.Cast(Of DataRowView)().Select(Function(r) CStr(r("GrpName"))))
+    End Sub
 End Class
