@@ -256,7 +256,8 @@ Public Class frmNew
             rec2 = New Recordset
             rec2.Open("Select * from tbUserProperty", con, LockType.Optimistic, CommandType.Text)
             rec2.AddNew()
-            rec2.Fields(0).Value = CStr(Day(Date.Today) + 10) & CStr(Minute(DateTime.Now) + 10) & CStr(Hour(DateTime.Now) + 10) & CStr(Second(DateTime.Now) + 13)
+            ' The same id as the tbProperty row, even if the clock has moved on since.
+            rec2.Fields(0).Value = rec1.Fields(0).Value
             rec2.Fields(1).Value = txtValue.Text
             rec2.Fields(2).Value = "0"
             rec2.Update()
@@ -281,7 +282,7 @@ Public Class frmNew
             rec5.Open("Select * from tbUserUnits", con, LockType.Optimistic, CommandType.Text)
             rec5.AddNew()
             strID = CStr(Day(Date.Today) + 10) & CStr(Minute(DateTime.Now) + 10) & CStr(Hour(DateTime.Now) + 10) & CStr(Second(DateTime.Now) + 10)
-            rec5.Fields(0).Value = CStr(Day(Date.Today) + 10) & CStr(Minute(DateTime.Now) + 10) & CStr(Hour(DateTime.Now) + 10) & CStr(Second(DateTime.Now) + 10)
+            rec5.Fields(0).Value = rec4.Fields(0).Value
             rec5.Fields(1).Value = txtUnitValue.Text
             rec5.Fields(4).Value = "0"
             rec5.Fields(3).Value = rec1.Fields(0).Value
@@ -304,8 +305,8 @@ Public Class frmNew
         ' A separate If rather than ElseIf; the radio buttons are exclusive, so only one branch
         ' runs per click.
         If rbutUnit.Checked = True Then
-            ' In Unit mode the same box holds the factor, so here it must be numeric.
-            If Len(Trim(txtUnitValue.Text)) = 0 Or IsNumeric(txtUnitValue.Text) = False Then
+            ' In Unit mode the same box holds the factor, so here it must be a number other than 0.
+            If Len(Trim(txtUnitValue.Text)) = 0 Or IsNumeric(txtUnitValue.Text) = False Or Val(txtUnitValue.Text) = 0 Then
                 MsgBox("Invalid Base Unit", 16, "EngCalc - CYVELOR Tech")
                 txtUnitValue.Focus()
                 Exit Sub
@@ -322,9 +323,9 @@ Public Class frmNew
 
             Try
                 rec3 = New Recordset
-                rec3.Open("select * from tbGroup where GrpName='" & Replace(TypeNm, "'", "''") & "'", con)
+                rec3.Open("select * from tbUnits where UName='" & Replace(TypeNm, "'", "''") & "'", con)
                 If rec3.Fields(1).Value = Trim(txtValue.Text) Then
-                    MsgBox("Property already exsists", MsgBoxStyle.Exclamation, "EngCalc - CYVELOR Tech")
+                    MsgBox("Unit already exists", MsgBoxStyle.Exclamation, "EngCalc - CYVELOR Tech")
                     Me.txtValue.Focus()
                     Exit Sub
                 End If
@@ -341,10 +342,12 @@ Public Class frmNew
             ' Stores the id of the selected property.
             rec1.Fields(3).Value = CStr(cbProperty.SelectedValue)
             Dim strProperty As String
-            ' Leaving here skips the Update of the tbUnits row started above and the clearing of
-            ' the inputs.
-            If Len(Trim(Me.cbUnit.SelectedValue.ToString)) = 0 Then
+            ' With no unit selected the value is Nothing. Leaving here drops the tbUnits row started
+            ' above unsaved, and keeps the inputs.
+            If Len(Trim(CStr(Me.cbUnit.SelectedValue))) = 0 Then
                 MsgBox("Select a Unit from the list Below", 16, "EngCalc - CYVELOR Tech")
+                rec1.Close()
+                rec3.Close()
                 Exit Sub
             Else
                 Dim N1 As String
@@ -354,8 +357,7 @@ Public Class frmNew
                 rec2.Open("select * from tbUnits where UID ='" & Replace(N1, "'", "''") & "'", con, LockType.Optimistic, CommandType.Text)
                 strProperty = rec2.Fields(2).Value
                 ' The new factor is the chosen unit's stored factor divided by the entered value.
-                ' With a stored factor of 1 and 1000 entered, 0.001 is saved as text. Double
-                ' division by zero gives Infinity, not an error.
+                ' With a stored factor of 1 and 1000 entered, 0.001 is saved as text.
                 dblUnitVal = CDbl(strProperty) / CDbl(txtUnitValue.Text)
                 rec1.Fields(2).Value = dblUnitVal.ToString
                 rec1.Update()
@@ -363,7 +365,7 @@ Public Class frmNew
                 rec4 = New Recordset
                 rec4.Open("Select * from tbUserUnits", con, LockType.Optimistic, CommandType.Text)
                 rec4.AddNew()
-                rec4.Fields(0).Value = CStr(Day(Date.Today) + 10) & CStr(Minute(DateTime.Now) + 10) & CStr(Hour(DateTime.Now) + 10) & CStr(Second(DateTime.Now) + 10)
+                rec4.Fields(0).Value = rec1.Fields(0).Value
                 rec4.Fields(1).Value = txtValue.Text
                 rec4.Fields(4).Value = "0"
                 rec4.Fields(3).Value = CStr(cbProperty.SelectedValue)

@@ -8,9 +8,11 @@ Public Class NewAndOptionsTests
         Dim add As frmNew = Shown(Of frmNew)()
         add.rbutUnit.Checked = True
         add.cbProperty.SelectedValue = 1006L
-        add.cbUnit.SelectedValue = 2034L
+        add.cbUnit.SelectedIndex = -1
         add.txtValue.Text = "Hectopascal"
         add.txtUnitValue.Text = "100"
+        Assert.Equal({"Select a Unit from the list Below"}, Messages(Sub() add.MenuItem1.PerformClick()))
+        add.cbUnit.SelectedValue = 2034L
         add.MenuItem1.PerformClick()
         main.MenuItem11.PerformClick()
         Dim conv As frmUnitConvert = Shown(Of frmUnitConvert)()
