@@ -26,7 +26,7 @@ Public Class frmUnitConvert
             rec1.MoveNext()
 
         Loop
-        If Err.Number > 0 Then
+        If lstUnitFrm.Items.Count = 0 Then
             MsgBox("No unit available for this property. To add new unit for this property go to 'Tools' -> 'New'.")
         Else
             rec1.Close()
@@ -117,13 +117,16 @@ Public Class frmUnitConvert
         ToT = lstUnitTo.SelectedItem.ToString
 
         Module2.rec1 = New InTheHand.AdoceNet.Recordset
-        Module2.rec1.Open("select * from tbUnits where UName='" & Replace(FromT, "'", "''") & "' and  PropID ='" & Replace(ua, "'", "''") & "'", Module2.con)
+        ' The units were listed under SID(ua), so they are looked up there too.
+        Module2.rec1.Open("select * from tbUnits where UName='" & Replace(FromT, "'", "''") & "' and  PropID ='" & Replace(SID(ua), "'", "''") & "'", Module2.con)
 
         ' Fields(1) is the unit name, which DoConvert uses again as its UName key.
         Uunit1 = rec1.Fields(1).Value
+        rec1.Close()
         Module2.rec2 = New InTheHand.AdoceNet.Recordset
-        Module2.rec2.Open("select * from tbUnits where UName='" & Replace(ToT, "'", "''") & "' and  PropID ='" & Replace(ua, "'", "''") & "'", Module2.con)
+        Module2.rec2.Open("select * from tbUnits where UName='" & Replace(ToT, "'", "''") & "' and  PropID ='" & Replace(SID(ua), "'", "''") & "'", Module2.con)
         Uunit2 = rec2.Fields(1).Value
+        rec2.Close()
 
         ' These property ids skip DoConvert and use the fixed temperature formulas below.
         If ua = "1021" Or ua = "1015" Or ua = "1017" Or ua = "1020" Then
