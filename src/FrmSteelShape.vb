@@ -38,8 +38,8 @@ Partial Public Class FrmSteelShape
         lstProperty.Items.Add("Steel Channels (Met)")
         lstProperty.Items.Add("Steel I-Beams(S Sections)(US)")
         lstProperty.Items.Add("Steel I-Beams(S Sections)(MET)")
-        lstProperty.Items.Add("Steel I-Beams(W Sections)(US)")
         lstProperty.Items.Add("Steel I-Beams(W Sections)(MET)")
+        lstProperty.Items.Add("Steel I-Beams(W Sections)(US)")
 
     End Sub
 

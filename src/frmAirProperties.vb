@@ -68,7 +68,7 @@ Partial Public Class frmAirProperties
         ' after the old ones. Only the visible boxes 0 to 4 are cleared.
         Call clsCMD()
         rec1 = New InTheHand.AdoceNet.Recordset
-        rec1.Open("select * from PropAir where PID= ' " & bytSelectItem & "'", con)
+        rec1.Open("select * from PropAir where PID= '" & bytSelectItem & "'", con)
         Do While rec1.EOF = False
 
             ' Field 0 is skipped, and fields 1 to 8 go to cboval0 to cboval7 in order. Changing

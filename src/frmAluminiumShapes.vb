@@ -312,7 +312,7 @@ Public Class frmAluminiumShapes
         ' The lists are emptied before the reload so items from the previous family do not shift
         ' the row indexes.
         clsCMD()
-        rec1.Open("select * from PropALUShapes where PID= ' " & bytSelectItem & "'", con)
+        rec1.Open("select * from PropALUShapes where PID= '" & bytSelectItem & "'", con)
 
         ' Each row adds one item to every list, including cboval7 when it is hidden, so item n in
         ' any list belongs to the same section row. The index sync in cbTemp depends on this.

@@ -316,6 +316,7 @@ End Sub
             cboval8.Text = ""
         End If
         If cboval9.Visible = True Then
+            cboval9.Items.Clear()
             cboval9.Text = ""
         End If
         If cboval10.Visible = True Then

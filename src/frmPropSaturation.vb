@@ -291,7 +291,7 @@ Partial Public Class frmPropSaturation
 
         ' bytSelectItem is the PID of the chosen table, so one list pick loads that one table's
         ' rows.
-        rec1.Open("select * from PropSaturation where PID= ' " & bytSelectItem & "'", con) 'display prop from database
+        rec1.Open("select * from PropSaturation where PID= '" & bytSelectItem & "'", con) 'display prop from database
         While Not rec1.EOF  'move to the end of record
             ' Every box gets exactly one item per record, in the same order, so index i means the
             ' same table row in all eight boxes; cbTemp depends on this. Column 0 is not shown,

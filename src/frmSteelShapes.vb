@@ -206,7 +206,7 @@ Public Class frmSteelShapes
         lstProperty.Items.Add("Steel Channels (Met)")
         lstProperty.Items.Add("Steel I-Beams(S Sections)(US)")
         lstProperty.Items.Add("Steel I-Beams(S Sections)(MET)")
-        lstProperty.Items.Add("Steel I-Beams(W Sections)(US)")
         lstProperty.Items.Add("Steel I-Beams(W Sections)(MET)")
+        lstProperty.Items.Add("Steel I-Beams(W Sections)(US)")
     End Sub
 End Class

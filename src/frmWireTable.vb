@@ -145,11 +145,11 @@ Partial Public Class frmWireTable
             lblVal0.Text = "Wire Gauge(AWG)"
             lblVal1.Text = "Nom dia(in)"
             lblVal2.Text = "Area (Circ Mils)"
-            lblVal3.Text = "Weight (kg/1000m)"
-            lblVal4.Text = "Length (m/kg)"
-            lblVal5.Text = "Resistance (ohms/km)"
-            lblVal6.Text = "Length (m/ohm)"
-            lblVal7.Text = "Resistance (ohms/kg)"
+            lblVal3.Text = "Weight (Lbs/1000ft)"
+            lblVal4.Text = "Length (ft/pound)"
+            lblVal5.Text = "Resistance(Ohms/1000ft)"
+            lblVal6.Text = "Length(ft/Ohm)"
+            lblVal7.Text = "Resistance(Ohms/Pound)"
             cboval7.Visible = True
 
         ElseIf lstProperty.SelectedIndex = 3 Then

@@ -32,7 +32,19 @@ Public Class ReferenceTests
         steel.cboval0.SelectedIndex = 1
         Assert.Equal("S4 x 7.7", steel.cboval0.Text)
         Assert.Equal("0.764", steel.cboval7.Text)
-        ' Saturation queries PID= ' 2', with a space inside the quotes.
+        ' Each W-section entry gets the units of the rows it lists.
+        steel.lstProperty.SelectedItem = "Steel I-Beams(W Sections)(US)"
+        Assert.Equal("Nominal Depth (in)", steel.lblval1.Text)
+        Assert.Equal("W6 x 15", steel.cboval0.Items(0))
+        steel.lstProperty.SelectedItem = "Steel I-Beams(W Sections)(MET)"
+        Assert.Equal("Depth(mm)", steel.lblval1.Text)
+        Assert.Equal("W152 x 22.3", steel.cboval0.Items(0))
+        ' The US copper wire table is in US units, headings and figures alike.
+        Launch(main, 1, 230)
+        Dim wire As frmWireTable = Shown(Of frmWireTable)()
+        wire.lstProperty.SelectedItem = "Bare Copper Wire(US)"
+        Assert.Equal("Weight (Lbs/1000ft)", wire.lblVal3.Text)
+        Assert.Equal("126.3", wire.cboval3.Items(0))
         Launch(main, 2, 220)
         Dim sat As frmPropSaturation = Shown(Of frmPropSaturation)()
         sat.lstProperty.SelectedIndex = 1
