@@ -53,6 +53,8 @@ Module Module2
                 Dim fileDelete1 As New System.IO.FileInfo(strPath1)
                 If (fileDelete1.Exists) Then fileDelete1.Delete()
             Catch ex As Exception
+                ' The database could not be opened: say why before its first query fails.
+                MsgBox(ex.Message, MsgBoxStyle.Critical, "EngCalc - CYVELOR Tech")
             End Try
         Else
             Try
@@ -61,7 +63,8 @@ Module Module2
                 Dim strPath2 As String = AppPath() & "\WinCK1"
                 Dim fileDelete2 As New System.IO.FileInfo(strPath2)
                 If (fileDelete2.Exists) Then fileDelete2.Delete()
-            Catch
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical, "EngCalc - CYVELOR Tech")
             End Try
         End If
 
@@ -125,7 +128,7 @@ Module Module2
     Public Function fact(ByVal MUN As Long)
         On Error Resume Next
         Dim result As Double
-        If MUN < 0 Or MUN = 0 Then
+        If MUN < 0 Then
             MsgBox("Illegal  Negative Factorial", 16, "EngCalc - CYVELOR Tech")
             fact = MUN
         ElseIf MUN > 25 Then

@@ -251,6 +251,7 @@ Public Class frmFormulaDisp1
                 If i = 5 Then txtValues6.Focus()
                 If i = 6 Then txtValues7.Focus()
                 If i = 7 Then txtValues8.Focus()
+                rec4.Close()
                 Exit Sub
             Else
                 ' Pads a leading decimal point with a zero, so ".5" becomes "0.5".
@@ -263,10 +264,9 @@ Public Class frmFormulaDisp1
                 End If
             End If
         Next i
-        ' ReDim takes the upper bound, not the count, so p holds Fields(4) + 1 elements. The extra
-        ' last element is never assigned and stays 0. The display loop below still runs to
-        ' UBound(p), so with 3 outputs p(3) = 0 is written into txtValOP4.
-        ReDim p(rec4.Fields(4).Value)
+        ' ReDim takes the upper bound, not the count, so p holds one element per output and the
+        ' display loop below fills only the outputs' boxes.
+        ReDim p(rec4.Fields(4).Value - 1)
         For z = 0 To rec4.Fields(4).Value - 1
             strFormula = rec4.Fields(38 + z).Value
             For i = 1 To rec4.Fields(3).Value
@@ -336,6 +336,7 @@ Public Class frmFormulaDisp1
         Dim ipString() As String
         ' BOF on a fresh recordset means no row has this ID, and nothing is written.
         If rec4.BOF Then
+            rec4.Close()
         Else
             Dim a As Integer = rec4.Fields(3).Value
             ' Last index of the report array, not its length; see the layout note above.
@@ -557,9 +558,7 @@ Public Class frmFormulaDisp1
         Dim op As String
         Dim num2 As Object
         Dim pos As Integer
-        ' Any runtime error inside Eval skips the failing statement and continues with the values
-        ' computed so far.
-        On Error Resume Next
+        ' A runtime error inside Eval, such as a token that is not a number, reaches the caller.
         pos = 1
         While pos <= Len(expr)
             Select Case Mid$(expr, pos, 3)
@@ -633,7 +632,6 @@ Public Class frmFormulaDisp1
                         Case "<>"
                             num2 = num2 <> Token(expr, pos)
                     End Select
-                    Exit While
             End Select
         End While
         num1 = num1 + num2
@@ -641,9 +639,9 @@ Public Class frmFormulaDisp1
     End Function
     ''' <summary>
     ''' Reads one operand starting at pos and stops at the first operator character or space. pos is
-    ''' passed ByVal, so this scanning does not move the caller's position.
+    ''' passed ByRef, so the caller goes on after the operand.
     ''' </summary>
-    Private Function Token(ByVal expr As String, ByVal pos As Integer)
+    Private Function Token(ByVal expr As String, ByRef pos As Integer)
         Dim tpos As Integer
         Dim func As String
         Dim ch As String
@@ -812,18 +810,19 @@ Public Class frmFormulaDisp1
 
 
     ''' <summary>
-    ''' Multiplies NUM down to 1, so fact(5) = 120. For 0 or below, or above 25, it shows a message
-    ''' and returns NUM unchanged.
+    ''' Multiplies NUM down to 1, so fact(5) = 120 and fact(0) = 1. Below 0, or above 25, it shows a
+    ''' message and returns NUM unchanged.
     ''' </summary>
     Public Function fact(ByVal NUM As Long)
-        If NUM < 0 Or NUM = 0 Then
+        If NUM < 0 Then
             MsgBox("Illegal Negative Factorial", MsgBoxStyle.Critical, "MxCalc - CYVELOR Tech")
             Return NUM
         ElseIf NUM > 25 Then
             MsgBox("value too large", MsgBoxStyle.Critical, "MxCalc - CYVELOR Tech")
             Return NUM
         Else
-            Dim nValue As Integer
+            ' A Double, because 13! and above pass the range of an Integer.
+            Dim nValue As Double
             nValue = 1
             Do While NUM > 0
                 nValue *= NUM

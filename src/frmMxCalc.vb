@@ -605,10 +605,10 @@ Partial Public Class frmMxCalc
     End Sub
 
     ''' <summary>
-    ''' Zero, negatives and values above 25 show a message and return NUM unchanged.
+    ''' Negatives and values above 25 show a message and return NUM unchanged; fact(0) is 1.
     ''' </summary>
     Public Function fact(ByVal NUM As Long)
-        If NUM < 0 Or NUM = 0 Then
+        If NUM < 0 Then
             MsgBox("Illegal Negative Factorial", MsgBoxStyle.Critical, "MxCalc - Northwind Apps")
             fact = NUM
         ElseIf NUM > 25 Then
