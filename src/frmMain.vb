@@ -1,7 +1,6 @@
 Public Class frmMain
     Inherits System.Windows.Forms.Form
-    Dim flap As String
-    Dim flap11 As String = 0
+    Dim strKeepOpen As String = 0
 
     Public Sub New()
         MyBase.New()
@@ -9,7 +8,7 @@ Public Class frmMain
     End Sub
 
     Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
-        flap11 = 1
+        strKeepOpen = 1
         Dim f11 As New frmMxCalc
         f11.Show()
     End Sub
@@ -27,24 +26,23 @@ Public Class frmMain
         ' The members are set before the source, so the first group's GID is the value when
         ' binding selects it, and its calculators are listed at once. lstMain below likewise.
         cbGroup.DisplayMember = "GrpName"
-        cbGroup.ValueMember = "GID".ToString
+        cbGroup.ValueMember = "GID"
         cbGroup.DataSource = ds1.Tables("tbl_Category")
     End Sub
 
     Private Sub cbGroup_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbGroup.SelectedIndexChanged
         ' Picking a group reloads the calculator list with only the rows whose GID matches.
-        Dim str1 As String = cbGroup.SelectedValue.ToString
-        Dim dac As New InTheHand.Data.Adoce.AdoceDataAdapter("select * from tbMain where GID='" & Replace(str1, "'", "''") & "'", con1)
+        Dim dac As New InTheHand.Data.Adoce.AdoceDataAdapter("select * from tbMain where GID='" & Replace(cbGroup.SelectedValue.ToString, "'", "''") & "'", con1)
         Dim ds As New DataSet("tbl_Category")
         dac.Fill(ds, "tbl_Category")
         lstMain.DisplayMember = "Title"
-        lstMain.ValueMember = "ID".ToString()
+        lstMain.ValueMember = "ID"
         lstMain.DataSource = ds.Tables("tbl_Category")
         cbGroup.Text = "Select a Group"
     End Sub
 
     Private Sub cmdLaunch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLaunch.Click
-        flap11 = 1
+        strKeepOpen = 1
 
         Try
             ' lblDisplay holds the title of the selected calculator, which is set when the list
@@ -143,7 +141,7 @@ Public Class frmMain
 
 
             Dim intNextValue1 As Integer
-            Dim tempvv As String
+            Dim strToken As String
             Dim strTemp1 As String
 
             intNextValue1 = 1
@@ -161,20 +159,20 @@ Public Class frmMain
                     ' A "9999" token reserves a slot but stores nothing in it. For example
                     ' "4,9999,7" puts unit 4 in slot 0, leaves slot 1 empty and puts unit 7 in
                     ' slot 2. This keeps later units aligned with their input or output row.
-                    If tempvv = "9999" Then
+                    If strToken = "9999" Then
                         z += 1
                         intNextValue1 += 1
-                        tempvv = ""
+                        strToken = ""
                     Else
 
                         ' A non-numeric token throws here. The Catch below shows the error and no
                         ' formula form is shown.
-                        arrUnitID(z) = CLng(tempvv)
+                        arrUnitID(z) = CLng(strToken)
 
                         rec2 = New InTheHand.AdoceNet.Recordset
                         ' Single quotes are doubled because every value in these queries is placed
                         ' inside a quoted SQL literal.
-                        rec2.Open("Select UID,UName from tbUnits where UID = '" & Replace(tempvv, "'", "''") & "' ", con)
+                        rec2.Open("Select UID,UName from tbUnits where UID = '" & Replace(strToken, "'", "''") & "' ", con)
 
                         ' Field 1 is UName, following the column order in the select.
                         arrUnitName(z) = rec2.Fields(1).Value
@@ -182,11 +180,11 @@ Public Class frmMain
 
                         z += 1
                         intNextValue1 += 1
-                        tempvv = ""
+                        strToken = ""
                     End If
 
                 Else
-                    tempvv = tempvv & Mid(strUnitsCSV, intNextValue1, 1)
+                    strToken = strToken & Mid(strUnitsCSV, intNextValue1, 1)
                     intNextValue1 = intNextValue1 + 1
                 End If
 
@@ -445,14 +443,9 @@ ii15:       For z = 0 To 16
     End Function
 
     Private Sub lstMain_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstMain.SelectedIndexChanged
-        Dim srt1 As String = lstMain.SelectedValue.ToString
-
-
-
-
         rec1 = New InTheHand.AdoceNet.Recordset
         ' Single quotes in the ID are doubled because it is placed inside a quoted SQL literal.
-        rec1.Open("select * from tbMain where ID =  '" & Replace(srt1, "'", "''") & "'", con)
+        rec1.Open("select * from tbMain where ID =  '" & Replace(lstMain.SelectedValue.ToString, "'", "''") & "'", con)
 
         lblDisplay.Text = rec1.Fields(2).ToString
         bytCntrIndex = 2
@@ -461,7 +454,7 @@ ii15:       For z = 0 To 16
     End Sub
 
     Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem5.Click
-        flap11 = 1
+        strKeepOpen = 1
         strformName = "a"
         Dim f7 As New frmHelp
         f7.LblTitle.Text = "Main Menu"
@@ -470,7 +463,7 @@ ii15:       For z = 0 To 16
     End Sub
 
     Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem6.Click
-        flap11 = 1
+        strKeepOpen = 1
         Dim f8 As New frmAbout
         f8.Show()
     End Sub
@@ -502,7 +495,7 @@ ii15:       For z = 0 To 16
     End Sub
 
     Private Sub MenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem9.Click
-        flap11 = 1
+        strKeepOpen = 1
         Dim f9 As New frmNew
         f9.Show()
         f9.txtUnitValue.Text = ""
@@ -512,7 +505,7 @@ ii15:       For z = 0 To 16
     End Sub
 
     Private Sub MenuItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem10.Click
-        flap11 = 1
+        strKeepOpen = 1
         Dim f10 As New frmoption
         f10.Show()
 
@@ -520,14 +513,14 @@ ii15:       For z = 0 To 16
     End Sub
 
     Private Sub MenuItem12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        flap11 = 1
+        strKeepOpen = 1
         Dim f11 As New frmMxCalc
         f11.Show()
 
     End Sub
 
     Private Sub MenuItem11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem11.Click
-        flap11 = 1
+        strKeepOpen = 1
         Dim f12 As New frmUnitConvert
         f12.Show()
         f12.txtInput.Text = ""
@@ -542,12 +535,12 @@ ii15:       For z = 0 To 16
     End Sub
 
     ''' <summary>
-    ''' Leaving this form quits the whole application unless a handler set flap11 to 1 just before
-    ''' opening another form. Any new handler that shows a form must set flap11 = 1 first, or the
-    ''' program exits as soon as focus moves to the new form.
+    ''' Leaving this form quits the whole application unless a handler set strKeepOpen to 1 just
+    ''' before opening another form. Any new handler that shows a form must set strKeepOpen = 1
+    ''' first, or the program exits as soon as focus moves to the new form.
     ''' </summary>
     Private Sub frmMain_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
-        If flap11 = 0 Then
+        If strKeepOpen = 0 Then
             Application.Exit()
         End If
     End Sub
@@ -558,9 +551,9 @@ ii15:       For z = 0 To 16
 
     ''' <summary>
     ''' Coming back to this form re-arms the exit rule, so each later form opened from here must set
-    ''' flap11 again.
+    ''' strKeepOpen again.
     ''' </summary>
     Private Sub frmMain_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
-        flap11 = 0
+        strKeepOpen = 0
     End Sub
 End Class
