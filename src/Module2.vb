@@ -12,7 +12,6 @@ Module Module2
     Private Const adUpdate As Integer = 16809984
     Public rec1, rec2, rec3, rec4, rec5 As Recordset
     Public con As Connection
-    Dim main1 As frmMain = New frmMain
     Dim Lic As frmLicense = New frmLicense
     Public strserial, strreturnVal As String
     Public frmval As Integer
@@ -125,20 +124,20 @@ Module Module2
     End Sub
     Public count1 As String
     Public ID, ProdID, ProdName, ProdCode As String
-    Public Function fact(ByVal MUN As Long)
+    Public Function fact(ByVal NUM As Long)
         On Error Resume Next
         Dim result As Double
-        If MUN < 0 Then
-            MsgBox("Illegal  Negative Factorial", 16, "EngCalc - CYVELOR Tech")
-            fact = MUN
-        ElseIf MUN > 25 Then
-            MsgBox("Value too large", 16, "EngCalc - CYVELOR Tech")
-            fact = MUN
+        If NUM < 0 Then
+            MsgBox("Illegal  Negative Factorial", MsgBoxStyle.Critical, "EngCalc - CYVELOR Tech")
+            fact = NUM
+        ElseIf NUM > 25 Then
+            MsgBox("Value too large", MsgBoxStyle.Critical, "EngCalc - CYVELOR Tech")
+            fact = NUM
         Else
             result = 1
-            While MUN > 0
-                result = result * MUN
-                MUN = MUN - 1
+            While NUM > 0
+                result = result * NUM
+                NUM = NUM - 1
             End While
             fact = result
         End If

@@ -6,7 +6,6 @@ Imports System.IO
 ''' file.
 ''' </summary>
 Public Class frmFormulaDisp1
-    Dim z3 As New frmMain
     Dim i As Integer
     Dim arrtxtValues As Array
     Dim arrFieldValues As Array
