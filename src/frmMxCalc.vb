@@ -38,7 +38,7 @@ Partial Public Class frmMxCalc
     ''' Angle mode: 1 degrees, 2 radians, 3 grads, set by the three option buttons. It is read when
     ''' a trig key is pressed, so changing the mode later does not alter text already entered.
     ''' </summary>
-    Public xxx As Integer
+    Public intAngleMode As Integer
     ''' <summary>
     ''' Parallel form of the expression, built key by key beside txtVal.Text. Forward trig keys add
     ''' an angle conversion here that the display does not show. It is saved to lstBack on each
@@ -65,14 +65,14 @@ Partial Public Class frmMxCalc
             txtVal.Text = txtVal.Text & "sqrt("
             strFunc = strFunc & "sqrt("
         ElseIf bytCat = 1 Then
-            If (xxx = 1) Then
+            If (intAngleMode = 1) Then
                 ' The argument is scaled to radians before the function applies. For example, 90
                 ' degrees becomes 3.141592654/180*90, about 1.5708. 100 grads becomes
                 ' 3.141592654/200*100, the same angle.
                 strFunc = strFunc & "sin(3.141592654/180*"
-            ElseIf (xxx = 2) Then
+            ElseIf (intAngleMode = 2) Then
                 strFunc = strFunc & "sin("
-            ElseIf (xxx = 3) Then
+            ElseIf (intAngleMode = 3) Then
                 strFunc = strFunc & "sin(3.141592654/200*"
             End If
 
@@ -85,11 +85,11 @@ Partial Public Class frmMxCalc
             txtVal.Text = txtVal.Text & "abs("
             strFunc = strFunc & "abs("
         ElseIf bytCat = 1 Then
-            If (xxx = 1) Then
+            If (intAngleMode = 1) Then
                 strFunc = strFunc & "cos(3.141592654/180*"
-            ElseIf (xxx = 2) Then
+            ElseIf (intAngleMode = 2) Then
                 strFunc = strFunc & "cos("
-            ElseIf (xxx = 3) Then
+            ElseIf (intAngleMode = 3) Then
                 strFunc = strFunc & "cos(3.141592654/200*"
             End If
             txtVal.Text = txtVal.Text & "cos("
@@ -107,11 +107,11 @@ Partial Public Class frmMxCalc
             txtVal.Text = txtVal.Text & "^"
             strFunc = strFunc & "^"
         ElseIf bytCat = 1 Then
-            If (xxx = 1) Then
+            If (intAngleMode = 1) Then
                 strFunc = strFunc & "tan(3.141592654/180*"
-            ElseIf (xxx = 2) Then
+            ElseIf (intAngleMode = 2) Then
                 strFunc = strFunc & "tan("
-            ElseIf (xxx = 3) Then
+            ElseIf (intAngleMode = 3) Then
                 strFunc = strFunc & "tan(3.141592654/200*"
             End If
             txtVal.Text = txtVal.Text & "tan("
@@ -129,11 +129,11 @@ Partial Public Class frmMxCalc
             txtVal.Text = txtVal.Text & "fact("
             strFunc = strFunc & "fact("
         ElseIf bytCat = 1 Then
-            If (xxx = 1) Then
+            If (intAngleMode = 1) Then
                 strFunc = strFunc & "cot(3.141592654/180*"
-            ElseIf (xxx = 2) Then
+            ElseIf (intAngleMode = 2) Then
                 strFunc = strFunc & "cot("
-            ElseIf (xxx = 3) Then
+            ElseIf (intAngleMode = 3) Then
                 strFunc = strFunc & "cot(3.141592654/200*"
             End If
             txtVal.Text = txtVal.Text & "cot("
@@ -158,11 +158,11 @@ Partial Public Class frmMxCalc
             ' For inverse functions the mode sets the unit of the result, not the argument. So a
             ' separate name per unit is used instead of a prefix on the argument.
             txtVal.Text = txtVal.Text & "asin("
-            If (xxx = 1) Then
+            If (intAngleMode = 1) Then
                 strFunc = strFunc & "asind("
-            ElseIf (xxx = 2) Then
+            ElseIf (intAngleMode = 2) Then
                 strFunc = strFunc & "asin("
-            ElseIf (xxx = 3) Then
+            ElseIf (intAngleMode = 3) Then
                 strFunc = strFunc & "asing("
             End If
 
@@ -175,11 +175,11 @@ Partial Public Class frmMxCalc
             strFunc = strFunc & "log("
         ElseIf bytCat = 1 Then
             txtVal.Text = txtVal.Text & "acos("
-            If (xxx = 1) Then
+            If (intAngleMode = 1) Then
                 strFunc = strFunc & "acosd("
-            ElseIf (xxx = 2) Then
+            ElseIf (intAngleMode = 2) Then
                 strFunc = strFunc & "acos("
-            ElseIf (xxx = 3) Then
+            ElseIf (intAngleMode = 3) Then
                 strFunc = strFunc & "acosg("
             End If
         ElseIf bytCat = 2 Then
@@ -199,11 +199,11 @@ Partial Public Class frmMxCalc
 
         ElseIf bytCat = 1 Then
             txtVal.Text = txtVal.Text & "atan("
-            If (xxx = 1) Then
+            If (intAngleMode = 1) Then
                 strFunc = strFunc & "atnd("
-            ElseIf (xxx = 2) Then
+            ElseIf (intAngleMode = 2) Then
                 strFunc = strFunc & "atn("
-            ElseIf (xxx = 3) Then
+            ElseIf (intAngleMode = 3) Then
                 strFunc = strFunc & "atng("
             End If
         ElseIf bytCat = 2 Then
@@ -222,11 +222,11 @@ Partial Public Class frmMxCalc
             strFunc = strFunc & "log2("
         ElseIf bytCat = 1 Then
             txtVal.Text = txtVal.Text & "acot("
-            If (xxx = 1) Then
+            If (intAngleMode = 1) Then
                 strFunc = strFunc & "acotd("
-            ElseIf (xxx = 2) Then
+            ElseIf (intAngleMode = 2) Then
                 strFunc = strFunc & "acot("
-            ElseIf (xxx = 3) Then
+            ElseIf (intAngleMode = 3) Then
                 strFunc = strFunc & "acotg("
             End If
         ElseIf bytCat = 2 Then
@@ -243,11 +243,11 @@ Partial Public Class frmMxCalc
     ''' </summary>
     Private Sub cmd18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd18.Click
         txtVal.Text = txtVal.Text & "sec("
-        If (xxx = 1) Then
+        If (intAngleMode = 1) Then
             strFunc = strFunc & "sec(3.141592654/180*"
-        ElseIf (xxx = 2) Then
+        ElseIf (intAngleMode = 2) Then
             strFunc = strFunc & "sec("
-        ElseIf (xxx = 3) Then
+        ElseIf (intAngleMode = 3) Then
             strFunc = strFunc & "sec(3.141592654/200*"
         End If
 
@@ -255,11 +255,11 @@ Partial Public Class frmMxCalc
 
     Private Sub cmd19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd19.Click
         txtVal.Text = txtVal.Text & "csc("
-        If (xxx = 1) Then
+        If (intAngleMode = 1) Then
             strFunc = strFunc & "csc(3.141592654/180*"
-        ElseIf (xxx = 2) Then
+        ElseIf (intAngleMode = 2) Then
             strFunc = strFunc & "csc("
-        ElseIf (xxx = 3) Then
+        ElseIf (intAngleMode = 3) Then
             strFunc = strFunc & "csc(3.141592654/200*"
         End If
     End Sub
@@ -272,11 +272,11 @@ Partial Public Class frmMxCalc
 
     Private Sub cmd21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd21.Click
         txtVal.Text = txtVal.Text & "acsc("
-        If (xxx = 1) Then
+        If (intAngleMode = 1) Then
             strFunc = strFunc & "acscd("
-        ElseIf (xxx = 2) Then
+        ElseIf (intAngleMode = 2) Then
             strFunc = strFunc & "acsc("
-        ElseIf (xxx = 3) Then
+        ElseIf (intAngleMode = 3) Then
             strFunc = strFunc & "acscg("
         End If
     End Sub
@@ -308,9 +308,7 @@ Partial Public Class frmMxCalc
     Private Sub cmdConv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim frmconvert As New frmUnitConvert
         If Not IsNumeric(txtVal.Text) And Len(txtVal.Text) > 0 Then
-            Dim Qeval As String
-            Qeval = MsgBox("Do you want to evaluate the expression before loading Unit Converter ?", MsgBoxStyle.YesNo)
-            If CDbl(Qeval) = 6 Then
+            If MsgBox("Do you want to evaluate the expression before loading Unit Converter ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 Call cmdEqualTo_Click(sender, e)
                 frmconvert.txtInput.Text = txtVal.Text
             End If
@@ -367,15 +365,15 @@ Partial Public Class frmMxCalc
     ''' Each handler sets the mode whenever its button's checked state changes.
     ''' </summary>
     Private Sub Option1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Option1.CheckedChanged
-        xxx = 1
+        intAngleMode = 1
     End Sub
 
     Private Sub Option2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Option2.CheckedChanged
-        xxx = 2
+        intAngleMode = 2
     End Sub
 
     Private Sub Option3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Option3.CheckedChanged
-        xxx = 3
+        intAngleMode = 3
     End Sub
 
     Private Sub cmdInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdInfo.Click
@@ -495,7 +493,7 @@ Partial Public Class frmMxCalc
     ''' MenuItem1 sets.
     ''' </summary>
     Private Sub frmMxCalc_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        xxx = 1
+        intAngleMode = 1
         bytCat = 0
         strFunc = ""
         cmd10.Visible = True
@@ -519,7 +517,7 @@ Partial Public Class frmMxCalc
         cmd16.Text = "Log10"
         cmd17.Text = "Log2"
         lstinfo.Visible = False
-        ' Checking Option1 also raises its CheckedChanged handler, which sets xxx to 1 again.
+        ' Checking Option1 also raises its CheckedChanged handler, which sets intAngleMode to 1 again.
         Option1.Checked = True
         cmdInfo.Text = "I"
     End Sub
@@ -791,11 +789,11 @@ Partial Public Class frmMxCalc
 
     '-- Trig Section
     Private Sub cmdSin_Click()
-        If (xxx = 1) Then
+        If (intAngleMode = 1) Then
             strFunc = strFunc & "sin(3.141592654/180*"
-        ElseIf (xxx = 2) Then
+        ElseIf (intAngleMode = 2) Then
             strFunc = strFunc & "sin("
-        ElseIf (xxx = 3) Then
+        ElseIf (intAngleMode = 3) Then
             strFunc = strFunc & "sin(3.141592654/200*"
         End If
 
@@ -803,11 +801,11 @@ Partial Public Class frmMxCalc
     End Sub
 
     Private Sub cmdCos_Click()
-        If (xxx = 1) Then
+        If (intAngleMode = 1) Then
             strFunc = strFunc & "cos(3.141592654/180*"
-        ElseIf (xxx = 2) Then
+        ElseIf (intAngleMode = 2) Then
             strFunc = strFunc & "cos("
-        ElseIf (xxx = 3) Then
+        ElseIf (intAngleMode = 3) Then
             strFunc = strFunc & "cos(3.141592654/200*"
         End If
 
@@ -815,11 +813,11 @@ Partial Public Class frmMxCalc
     End Sub
 
     Private Sub cmdTan_Click()
-        If (xxx = 1) Then
+        If (intAngleMode = 1) Then
             strFunc = strFunc & "tan(3.141592654/180*"
-        ElseIf (xxx = 2) Then
+        ElseIf (intAngleMode = 2) Then
             strFunc = strFunc & "tan("
-        ElseIf (xxx = 3) Then
+        ElseIf (intAngleMode = 3) Then
             strFunc = strFunc & "tan(3.141592654/200*"
         End If
 
@@ -827,11 +825,11 @@ Partial Public Class frmMxCalc
     End Sub
 
     Private Sub cmdCot_Click()
-        If (xxx = 1) Then
+        If (intAngleMode = 1) Then
             strFunc = strFunc & "cot(3.141592654/180*"
-        ElseIf (xxx = 2) Then
+        ElseIf (intAngleMode = 2) Then
             strFunc = strFunc & "cot("
-        ElseIf (xxx = 3) Then
+        ElseIf (intAngleMode = 3) Then
             strFunc = strFunc & "cot(3.141592654/200*"
         End If
 
@@ -840,11 +838,11 @@ Partial Public Class frmMxCalc
 
     Private Sub cmdSec_Click()
         txtVal.Text = txtVal.Text & "sec("
-        If (xxx = 1) Then
+        If (intAngleMode = 1) Then
             strFunc = strFunc & "sec(3.141592654/180*"
-        ElseIf (xxx = 2) Then
+        ElseIf (intAngleMode = 2) Then
             strFunc = strFunc & "sec("
-        ElseIf (xxx = 3) Then
+        ElseIf (intAngleMode = 3) Then
             strFunc = strFunc & "sec(3.141592654/200*"
         End If
 
@@ -852,11 +850,11 @@ Partial Public Class frmMxCalc
 
     Private Sub cmdCsc_Click()
         txtVal.Text = txtVal.Text & "csc("
-        If (xxx = 1) Then
+        If (intAngleMode = 1) Then
             strFunc = strFunc & "csc(3.141592654/180*"
-        ElseIf (xxx = 2) Then
+        ElseIf (intAngleMode = 2) Then
             strFunc = strFunc & "csc("
-        ElseIf (xxx = 3) Then
+        ElseIf (intAngleMode = 3) Then
             strFunc = strFunc & "csc(3.141592654/200*"
         End If
 
@@ -864,11 +862,11 @@ Partial Public Class frmMxCalc
 
     Private Sub cmdAsin_Click()
         txtVal.Text = txtVal.Text & "asin("
-        If (xxx = 1) Then
+        If (intAngleMode = 1) Then
             strFunc = strFunc & "asind("
-        ElseIf (xxx = 2) Then
+        ElseIf (intAngleMode = 2) Then
             strFunc = strFunc & "asin("
-        ElseIf (xxx = 3) Then
+        ElseIf (intAngleMode = 3) Then
             strFunc = strFunc & "asing("
         End If
 
@@ -876,11 +874,11 @@ Partial Public Class frmMxCalc
 
     Private Sub cmdAcos_Click()
         txtVal.Text = txtVal.Text & "acos("
-        If (xxx = 1) Then
+        If (intAngleMode = 1) Then
             strFunc = strFunc & "acosd("
-        ElseIf (xxx = 2) Then
+        ElseIf (intAngleMode = 2) Then
             strFunc = strFunc & "acos("
-        ElseIf (xxx = 3) Then
+        ElseIf (intAngleMode = 3) Then
             strFunc = strFunc & "acosg("
         End If
 
@@ -888,11 +886,11 @@ Partial Public Class frmMxCalc
 
     Private Sub cmdAtan_Click()
         txtVal.Text = txtVal.Text & "atan("
-        If (xxx = 1) Then
+        If (intAngleMode = 1) Then
             strFunc = strFunc & "atnd("
-        ElseIf (xxx = 2) Then
+        ElseIf (intAngleMode = 2) Then
             strFunc = strFunc & "atn("
-        ElseIf (xxx = 3) Then
+        ElseIf (intAngleMode = 3) Then
             strFunc = strFunc & "atng("
         End If
 
@@ -900,11 +898,11 @@ Partial Public Class frmMxCalc
 
     Private Sub cmdAcot_Click()
         txtVal.Text = txtVal.Text & "acot("
-        If (xxx = 1) Then
+        If (intAngleMode = 1) Then
             strFunc = strFunc & "acotd("
-        ElseIf (xxx = 2) Then
+        ElseIf (intAngleMode = 2) Then
             strFunc = strFunc & "acot("
-        ElseIf (xxx = 3) Then
+        ElseIf (intAngleMode = 3) Then
             strFunc = strFunc & "acotg("
         End If
     End Sub
@@ -916,11 +914,11 @@ Partial Public Class frmMxCalc
 
     Private Sub cmdAcsc_Click()
         txtVal.Text = txtVal.Text & "acsc("
-        If (xxx = 1) Then
+        If (intAngleMode = 1) Then
             strFunc = strFunc & "acscd("
-        ElseIf (xxx = 2) Then
+        ElseIf (intAngleMode = 2) Then
             strFunc = strFunc & "acsc("
-        ElseIf (xxx = 3) Then
+        ElseIf (intAngleMode = 3) Then
             strFunc = strFunc & "acscg("
         End If
     End Sub
@@ -980,7 +978,7 @@ Partial Public Class frmMxCalc
         strFunc = strFunc & "acsch("
     End Sub
 
-    Private Sub cndAcoth_Click()
+    Private Sub cmdAcoth_Click()
         txtVal.Text = txtVal.Text & "acoth("
         strFunc = strFunc & "acoth("
     End Sub
