@@ -16,12 +16,12 @@ Public Class frmoption
     ''' bytflgIndex records which radio button filled the lists: 2 group, 1 formula, 3 property, 0
     ''' unit. Every button handler branches on it.
     ''' </summary>
-    Dim bytflgIndex, bytTempIndex, bytTempFlg As Byte
+    Dim bytflgIndex As Byte
     ''' <summary>
-    ''' controll is 0 after a click in lst1 and 1 after a click in lst2. It starts at 0, so before
-    ''' any list click the buttons act on lst1.
+    ''' intActiveList is 0 after a click in lst1 and 1 after a click in lst2. It starts at 0, so
+    ''' before any list click the buttons act on lst1.
     ''' </summary>
-    Dim controll, i As Integer
+    Dim intActiveList, i As Integer
 
     Private Sub frmoption_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         rbutGroup.Enabled = True
@@ -46,25 +46,25 @@ Public Class frmoption
     ''' Group mode needs no combo. Both lists come straight from tbGroup, split on GrpDF.
     ''' </summary>
     Private Sub rbutGroup_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbutGroup.CheckedChanged
-        Dim cmd1, cmd2 As InTheHand.Data.Adoce.AdoceDataAdapter
+        Dim dac1, dac2 As InTheHand.Data.Adoce.AdoceDataAdapter
         Dim dts1, dts2 As DataSet
         cbProperty1.Visible = False
         bytflgIndex = 2
-        cmd1 = New InTheHand.Data.Adoce.AdoceDataAdapter("select * from tbGroup where GrpDF='0'", con1)
+        dac1 = New InTheHand.Data.Adoce.AdoceDataAdapter("select * from tbGroup where GrpDF='0'", con1)
         dts1 = New DataSet("tbl_Category")
-        cmd1.Fill(dts1, "tbl_Category")
+        dac1.Fill(dts1, "tbl_Category")
         ' Each call binds the list to a freshly filled DataSet. That is how the lists pick up
         ' flags changed in the database.
         lst1.DataSource = dts1.Tables("tbl_Category")
         lst1.DisplayMember = "GrpName"
-        lst1.ValueMember = "GID".ToString()
+        lst1.ValueMember = "GID"
 
-        cmd2 = New InTheHand.Data.Adoce.AdoceDataAdapter("select * from tbGroup where GrpDF='1'", con1)
+        dac2 = New InTheHand.Data.Adoce.AdoceDataAdapter("select * from tbGroup where GrpDF='1'", con1)
         dts2 = New DataSet("tbl_Category")
-        cmd2.Fill(dts2, "tbl_Category")
+        dac2.Fill(dts2, "tbl_Category")
         lst2.DataSource = dts2.Tables("tbl_Category")
         lst2.DisplayMember = "GrpName"
-        lst2.ValueMember = "GID".ToString()
+        lst2.ValueMember = "GID"
     End Sub
 
     ''' <summary>
@@ -72,7 +72,7 @@ Public Class frmoption
     ''' In any other mode it only moves focus.
     ''' </summary>
     Private Sub cbProperty1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbProperty1.SelectedIndexChanged
-        Dim cmd1, cmd2 As InTheHand.Data.Adoce.AdoceDataAdapter
+        Dim dac1, dac2 As InTheHand.Data.Adoce.AdoceDataAdapter
         Dim dts1, dts2 As DataSet
         Dim stid As String
         ' SelectedValue is Nothing when the combo has no selection, and ToString then raises
@@ -81,31 +81,31 @@ Public Class frmoption
         If rbutFormula.Checked = True Then
             ' The combo value goes through SID first, so some combo entries list the rows stored
             ' under another ID.
-            cmd1 = New InTheHand.Data.Adoce.AdoceDataAdapter("select * from tbMain where GID='" & SID(stid) & "' and DF ='0'", con1)
+            dac1 = New InTheHand.Data.Adoce.AdoceDataAdapter("select * from tbMain where GID='" & SID(stid) & "' and DF ='0'", con1)
             dts1 = New DataSet("tbl_Category")
-            cmd1.Fill(dts1, "tbl_Category")
+            dac1.Fill(dts1, "tbl_Category")
             lst1.DataSource = dts1.Tables("tbl_Category")
             lst1.DisplayMember = "Title"
-            lst1.ValueMember = "ID".ToString()
-            cmd2 = New InTheHand.Data.Adoce.AdoceDataAdapter("select * from tbMain where GID='" & SID(stid) & "' and DF ='1'", con1)
+            lst1.ValueMember = "ID"
+            dac2 = New InTheHand.Data.Adoce.AdoceDataAdapter("select * from tbMain where GID='" & SID(stid) & "' and DF ='1'", con1)
             dts2 = New DataSet("tbl_Category")
-            cmd2.Fill(dts2, "tbl_Category")
+            dac2.Fill(dts2, "tbl_Category")
             lst2.DataSource = dts2.Tables("tbl_Category")
             lst2.DisplayMember = "Title"
-            lst2.ValueMember = "ID".ToString()
+            lst2.ValueMember = "ID"
         ElseIf rbutUnit.Checked = True Then
-            cmd1 = New InTheHand.Data.Adoce.AdoceDataAdapter("select * from tbUnits  where PropID='" & SID(stid) & "' and DF='0'", con1)
+            dac1 = New InTheHand.Data.Adoce.AdoceDataAdapter("select * from tbUnits  where PropID='" & SID(stid) & "' and DF='0'", con1)
             dts1 = New DataSet("tbl_Category")
-            cmd1.Fill(dts1, "tbl_Category")
+            dac1.Fill(dts1, "tbl_Category")
             lst1.DataSource = dts1.Tables("tbl_Category")
             lst1.DisplayMember = "UName"
-            lst1.ValueMember = "UID".ToString()
-            cmd2 = New InTheHand.Data.Adoce.AdoceDataAdapter("select * from tbUnits  where PropID='" & SID(stid) & "' and DF='1'", con1)
+            lst1.ValueMember = "UID"
+            dac2 = New InTheHand.Data.Adoce.AdoceDataAdapter("select * from tbUnits  where PropID='" & SID(stid) & "' and DF='1'", con1)
             dts2 = New DataSet("tbl_Category")
-            cmd2.Fill(dts2, "tbl_Category")
+            dac2.Fill(dts2, "tbl_Category")
             lst2.DataSource = dts2.Tables("tbl_Category")
             lst2.DisplayMember = "UName"
-            lst2.ValueMember = "UID".ToString()
+            lst2.ValueMember = "UID"
         End If
 
         Label1.Focus()
@@ -120,8 +120,8 @@ Public Class frmoption
         Dim c As Integer
         c = 0
         ' An empty list has no selected item, and there is nothing to move.
-        If (controll = 0 And lst1.SelectedValue Is Nothing) Or (controll = 1 And lst2.SelectedValue Is Nothing) Then Exit Sub
-        If controll = 0 Then
+        If (intActiveList = 0 And lst1.SelectedValue Is Nothing) Or (intActiveList = 1 And lst2.SelectedValue Is Nothing) Then Exit Sub
+        If intActiveList = 0 Then
             lblDisplay.Text = lst2.Text
 
         Else
@@ -134,7 +134,7 @@ Public Class frmoption
         ' too. A refresh that changed it would run a second block.
         If bytflgIndex = 2 Then
 
-            If controll = 0 Then
+            If intActiveList = 0 Then
 
                 Dim fieldvalue As String
                 fieldvalue = lst1.SelectedValue.ToString
@@ -146,7 +146,7 @@ Public Class frmoption
                 rec1.Fields(5).Value = "1"
                 rec1.Update()
                 rec1.Close()
-            ElseIf controll = 1 Then
+            ElseIf intActiveList = 1 Then
 
                 Dim fieldvalue As String
                 fieldvalue = lst2.SelectedValue.ToString
@@ -163,7 +163,7 @@ Public Class frmoption
         End If
 
         If bytflgIndex = 1 Then
-            If controll = 0 Then
+            If intActiveList = 0 Then
                 Dim fieldvalue As String
                 fieldvalue = lst1.SelectedValue.ToString
                 rec1 = New InTheHand.AdoceNet.Recordset
@@ -173,7 +173,7 @@ Public Class frmoption
                 rec1.Fields(47).Value = "1"
                 rec1.Update()
                 rec1.Close()
-            ElseIf controll = 1 Then
+            ElseIf intActiveList = 1 Then
                 Dim fieldvalue As String
                 fieldvalue = lst2.SelectedValue.ToString
                 rec1 = New InTheHand.AdoceNet.Recordset
@@ -189,7 +189,7 @@ Public Class frmoption
 
         If bytflgIndex = 3 Then
 
-            If controll = 0 Then
+            If intActiveList = 0 Then
                 Dim fieldvalue As String
                 fieldvalue = lst1.SelectedValue.ToString
                 rec1 = New InTheHand.AdoceNet.Recordset
@@ -198,7 +198,7 @@ Public Class frmoption
                 rec1.Fields(2).Value = "1"
                 rec1.Update()
                 rec1.Close()
-            ElseIf controll = 1 Then
+            ElseIf intActiveList = 1 Then
                 Dim fieldvalue As String
                 fieldvalue = lst2.SelectedValue.ToString
                 rec1 = New InTheHand.AdoceNet.Recordset
@@ -211,7 +211,7 @@ Public Class frmoption
         End If
 
         If bytflgIndex = 0 Then
-            If controll = 0 Then
+            If intActiveList = 0 Then
                 Dim fieldvalue As String
                 fieldvalue = lst1.SelectedValue.ToString
                 rec1 = New InTheHand.AdoceNet.Recordset
@@ -221,7 +221,7 @@ Public Class frmoption
                 rec1.Fields(4).Value = "1"
                 rec1.Update()
                 rec1.Close()
-            ElseIf controll = 1 Then
+            ElseIf intActiveList = 1 Then
                 Dim fieldvalue As String
                 fieldvalue = lst2.SelectedValue.ToString
                 rec1 = New InTheHand.AdoceNet.Recordset
@@ -239,7 +239,7 @@ Public Class frmoption
     ''' Sets every row of the current table to "1", whichever list was clicked last.
     ''' </summary>
     Private Sub cmdHideAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHideAll.Click
-        If controll = 0 Then
+        If intActiveList = 0 Then
             lblDisplay.Text = lst2.Text
 
         Else
@@ -248,7 +248,7 @@ Public Class frmoption
         End If
 
         If bytflgIndex = 2 Then
-            If controll = 0 Then
+            If intActiveList = 0 Then
                 rec1 = New InTheHand.AdoceNet.Recordset
                 rec1.Open("select * from tbGroup ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
                 While rec1.EOF = False
@@ -275,7 +275,7 @@ Public Class frmoption
         End If
 
         If bytflgIndex = 1 Then
-            If controll = 0 Then
+            If intActiveList = 0 Then
                 rec1 = New InTheHand.AdoceNet.Recordset
                 rec1.Open("select * from tbMain ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
                 While rec1.EOF = False
@@ -300,7 +300,7 @@ Public Class frmoption
         End If
 
         If bytflgIndex = 3 Then
-            If controll = 0 Then
+            If intActiveList = 0 Then
                 rec1 = New InTheHand.AdoceNet.Recordset
                 rec1.Open("select * from tbProperty ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
                 While rec1.EOF = False
@@ -323,7 +323,7 @@ Public Class frmoption
         End If
 
         If bytflgIndex = 0 Then
-            If controll = 0 Then
+            If intActiveList = 0 Then
                 rec1 = New InTheHand.AdoceNet.Recordset
                 rec1.Open("select * from tbUnits ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
                 While rec1.EOF = False
@@ -353,7 +353,7 @@ Public Class frmoption
     ''' them to the Show list.
     ''' </summary>
     Private Sub cmdShowAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdShowAll.Click
-        If controll = 0 Then
+        If intActiveList = 0 Then
             lblDisplay.Text = lst2.Text
 
         Else
@@ -361,7 +361,7 @@ Public Class frmoption
 
         End If
         If bytflgIndex = 2 Then
-            If controll = 0 Then
+            If intActiveList = 0 Then
                 rec1 = New InTheHand.AdoceNet.Recordset
                 rec1.Open("select * from tbGroup ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
                 While rec1.EOF = False
@@ -387,7 +387,7 @@ Public Class frmoption
 
         If bytflgIndex = 1 Then
 
-            If controll = 0 Then
+            If intActiveList = 0 Then
                 rec1 = New InTheHand.AdoceNet.Recordset
                 rec1.Open("select * from tbMain ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
                 While rec1.EOF = False
@@ -411,7 +411,7 @@ Public Class frmoption
         End If
 
         If bytflgIndex = 3 Then
-            If controll = 0 Then
+            If intActiveList = 0 Then
                 rec1 = New InTheHand.AdoceNet.Recordset
                 rec1.Open("select * from tbProperty ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
                 While rec1.EOF = False
@@ -434,7 +434,7 @@ Public Class frmoption
         End If
 
         If bytflgIndex = 0 Then
-            If controll = 0 Then
+            If intActiveList = 0 Then
                 rec1 = New InTheHand.AdoceNet.Recordset
                 rec1.Open("select * from tbUnits ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
                 While rec1.EOF = False
@@ -468,7 +468,7 @@ Public Class frmoption
     ''' cbProperty1_SelectedIndexChanged.
     ''' </summary>
     Private Sub rbutFormula_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbutFormula.CheckedChanged
-        Dim cmd As InTheHand.Data.Adoce.AdoceDataAdapter
+        Dim dac As InTheHand.Data.Adoce.AdoceDataAdapter
         Dim dts As DataSet
         ' Unchecking, when another mode is chosen, raises this too.
         If rbutFormula.Checked = False Then Exit Sub
@@ -480,11 +480,11 @@ Public Class frmoption
 
         ' No flag filter: groups on the Hide list can still be chosen here to manage their
         ' formulas.
-        cmd = New InTheHand.Data.Adoce.AdoceDataAdapter("select * from tbGroup", con1)
+        dac = New InTheHand.Data.Adoce.AdoceDataAdapter("select * from tbGroup", con1)
         dts = New DataSet("tbl_Category")
-        cmd.Fill(dts, "tbl_Category")
+        dac.Fill(dts, "tbl_Category")
         cbProperty1.DisplayMember = "GrpName"
-        cbProperty1.ValueMember = "GID".ToString()
+        cbProperty1.ValueMember = "GID"
         cbProperty1.DataSource = dts.Tables("tbl_Category")
     End Sub
     ''' <summary>
@@ -492,23 +492,23 @@ Public Class frmoption
     ''' column is PropId.
     ''' </summary>
     Private Sub rButProperty_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rButProperty.CheckedChanged
-        Dim cmd1, cmd2 As InTheHand.Data.Adoce.AdoceDataAdapter
+        Dim dac1, dac2 As InTheHand.Data.Adoce.AdoceDataAdapter
         cbProperty1.Visible = False
         Dim dts1, dts2 As DataSet
         bytflgIndex = 3
-        cmd1 = New InTheHand.Data.Adoce.AdoceDataAdapter("Select * From tbProperty where DF='0'", con1)
+        dac1 = New InTheHand.Data.Adoce.AdoceDataAdapter("Select * From tbProperty where DF='0'", con1)
         dts1 = New DataSet("tbl_Category")
-        cmd1.Fill(dts1, "tbl_Category")
+        dac1.Fill(dts1, "tbl_Category")
         lst1.DataSource = dts1.Tables("tbl_Category")
         lst1.DisplayMember = "TypeName"
-        lst1.ValueMember = "PropId".ToString()
+        lst1.ValueMember = "PropId"
 
-        cmd2 = New InTheHand.Data.Adoce.AdoceDataAdapter("Select * From tbProperty where DF='1'", con1)
+        dac2 = New InTheHand.Data.Adoce.AdoceDataAdapter("Select * From tbProperty where DF='1'", con1)
         dts2 = New DataSet("tbl_Category")
-        cmd2.Fill(dts2, "tbl_Category")
+        dac2.Fill(dts2, "tbl_Category")
         lst2.DataSource = dts2.Tables("tbl_Category")
         lst2.DisplayMember = "TypeName"
-        lst2.ValueMember = "PropId".ToString()
+        lst2.ValueMember = "PropId"
     End Sub
 
     ''' <summary>
@@ -517,18 +517,18 @@ Public Class frmoption
     ''' </summary>
     Private Sub rbutUnit_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbutUnit.CheckedChanged
 
-        Dim cmd As InTheHand.Data.Adoce.AdoceDataAdapter
+        Dim dac As InTheHand.Data.Adoce.AdoceDataAdapter
         Dim dts As DataSet
         If rbutUnit.Checked = False Then Exit Sub
         bytflgIndex = 0
         cbProperty1.Visible = True
 
         MsgBox("Select a Property from the list Below", MsgBoxStyle.OkOnly, "MxCalc - CYVELOR Tech")
-        cmd = New InTheHand.Data.Adoce.AdoceDataAdapter("Select * From tbProperty", con1)
+        dac = New InTheHand.Data.Adoce.AdoceDataAdapter("Select * From tbProperty", con1)
         dts = New DataSet("tbl_Category")
-        cmd.Fill(dts, "tbl_Category")
+        dac.Fill(dts, "tbl_Category")
         cbProperty1.DisplayMember = "TypeName"
-        cbProperty1.ValueMember = "PropId".ToString()
+        cbProperty1.ValueMember = "PropId"
         cbProperty1.DataSource = dts.Tables("tbl_Category")
     End Sub
 
@@ -558,22 +558,22 @@ Public Class frmoption
     ''' Clicking a list only records which side the next button press acts on. It changes no data.
     ''' </summary>
     Private Sub lst1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lst1.Click
-        controll = 0
+        intActiveList = 0
     End Sub
 
 
     Private Sub lst2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lst2.Click
-        controll = 1
+        intActiveList = 1
     End Sub
 
     ''' <summary>
     ''' Runs the same steps as cmdHideSel: the item goes to whichever list it is not in, decided by
-    ''' controll and not by the arrow on the button.
+    ''' intActiveList and not by the arrow on the button.
     ''' </summary>
     Private Sub cmdShowSel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdShowSel.Click
         ' An empty list has no selected item, and there is nothing to move.
-        If (controll = 0 And lst1.SelectedValue Is Nothing) Or (controll = 1 And lst2.SelectedValue Is Nothing) Then Exit Sub
-        If controll = 0 Then
+        If (intActiveList = 0 And lst1.SelectedValue Is Nothing) Or (intActiveList = 1 And lst2.SelectedValue Is Nothing) Then Exit Sub
+        If intActiveList = 0 Then
             lblDisplay.Text = lst2.Text
 
         Else
@@ -581,7 +581,7 @@ Public Class frmoption
 
         End If
         If bytflgIndex = 2 Then
-            If controll = 0 Then
+            If intActiveList = 0 Then
 
                 Dim fieldvalue As String
                 fieldvalue = lst1.SelectedValue.ToString
@@ -590,7 +590,7 @@ Public Class frmoption
                 rec1.Fields(5).Value = "1"
                 rec1.Update()
                 rec1.Close()
-            ElseIf controll = 1 Then
+            ElseIf intActiveList = 1 Then
 
                 Dim fieldvalue As String
                 fieldvalue = lst2.SelectedValue.ToString
@@ -605,7 +605,7 @@ Public Class frmoption
         End If
 
         If bytflgIndex = 1 Then
-            If controll = 0 Then
+            If intActiveList = 0 Then
                 Dim fieldvalue As String
                 fieldvalue = lst1.SelectedValue.ToString
                 rec1 = New InTheHand.AdoceNet.Recordset
@@ -613,7 +613,7 @@ Public Class frmoption
                 rec1.Fields(47).Value = "1"
                 rec1.Update()
                 rec1.Close()
-            ElseIf controll = 1 Then
+            ElseIf intActiveList = 1 Then
                 Dim fieldvalue As String
                 fieldvalue = lst2.SelectedValue.ToString
                 rec1 = New InTheHand.AdoceNet.Recordset
@@ -626,7 +626,7 @@ Public Class frmoption
         End If
 
         If bytflgIndex = 3 Then
-            If controll = 0 Then
+            If intActiveList = 0 Then
                 Dim fieldvalue As String
                 fieldvalue = lst1.SelectedValue.ToString
                 rec1 = New InTheHand.AdoceNet.Recordset
@@ -634,7 +634,7 @@ Public Class frmoption
                 rec1.Fields(2).Value = "1"
                 rec1.Update()
                 rec1.Close()
-            ElseIf controll = 1 Then
+            ElseIf intActiveList = 1 Then
                 Dim fieldvalue As String
                 fieldvalue = lst2.SelectedValue.ToString
                 rec1 = New InTheHand.AdoceNet.Recordset
@@ -647,7 +647,7 @@ Public Class frmoption
         End If
 
         If bytflgIndex = 0 Then
-            If controll = 0 Then
+            If intActiveList = 0 Then
                 Dim fieldvalue As String
                 fieldvalue = lst1.SelectedValue.ToString
                 rec1 = New InTheHand.AdoceNet.Recordset
@@ -655,7 +655,7 @@ Public Class frmoption
                 rec1.Fields(4).Value = "1"
                 rec1.Update()
                 rec1.Close()
-            ElseIf controll = 1 Then
+            ElseIf intActiveList = 1 Then
                 Dim fieldvalue As String
                 fieldvalue = lst2.SelectedValue.ToString
                 rec1 = New InTheHand.AdoceNet.Recordset
