@@ -19,7 +19,6 @@ Public Class frmNew
 
     End Sub
 
-    Dim strID As String
     Dim strPropID As String
     Dim dblUnitVal As Double
 
@@ -85,7 +84,7 @@ Public Class frmNew
         Dim ds As New DataSet("tbl_Category")
         dadUnit.Fill(ds, "tbl_Category")
         Me.cbProperty.DisplayMember = "TypeName"
-        Me.cbProperty.ValueMember = CStr("PropId").ToString
+        Me.cbProperty.ValueMember = "PropId"
         Me.cbProperty.DataSource = ds.Tables("tbl_Category")
 
 
@@ -103,17 +102,15 @@ Public Class frmNew
         cmdBackspc.Visible = True
     End Sub
     Private Sub cbProperty_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbProperty.SelectedIndexChanged
-        Dim varItem As String
-        varItem = Me.cbProperty.SelectedValue.ToString
         ' SID replaces some property ids with another before the lookup, so those properties list
         ' the units stored under the replacement id. Doubling single quotes keeps the id inside
         ' the SQL string literal.
-        Dim dadUnit2 As New AdoceDataAdapter("select * from tbUnits where PropID='" & Replace(SID(varItem), "'", "''") & "'", con1)
+        Dim dadUnit2 As New AdoceDataAdapter("select * from tbUnits where PropID='" & Replace(SID(Me.cbProperty.SelectedValue.ToString), "'", "''") & "'", con1)
         Dim ds As New DataSet("tbl_Category")
         dadUnit2.Fill(ds, "tbl_Category")
         Me.cbUnit.DataSource = ds.Tables("tbl_Category")
         Me.cbUnit.DisplayMember = "UName"
-        Me.cbUnit.ValueMember = CStr("UID").ToString
+        Me.cbUnit.ValueMember = "UID"
     End Sub
 
     Private Sub cmdNumPad1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNumPad1.Click
@@ -214,23 +211,20 @@ Public Class frmNew
             ' In Property mode this box holds the base unit's name, so it must be non-empty and
             ' not numeric.
             If Len(Trim(txtUnitValue.Text)) = 0 Or IsNumeric(txtUnitValue.Text) = True Then
-                MsgBox("Invalid Base Unit", 16, "EngCalc - CYVELOR Tech")
+                MsgBox("Invalid Base Unit", MsgBoxStyle.Critical, "EngCalc - CYVELOR Tech")
                 txtUnitValue.Focus()
                 Exit Sub
             End If
 
             If Len(Trim(txtValue.Text)) = 0 Or IsNumeric(txtValue.Text) = True Then
-                MsgBox("Invalid Property Name", 16, "EngCalc - CYVELOR Tech")
+                MsgBox("Invalid Property Name", MsgBoxStyle.Critical, "EngCalc - CYVELOR Tech")
                 txtValue.Focus()
                 Exit Sub
             End If
 
-            Dim newProp As String
-            newProp = Me.txtValue.Text
-
             Try
                 rec3 = New Recordset
-                rec3.Open("select * from tbProperty where TypeName ='" & Replace(newProp, "'", "''") & "'", con)
+                rec3.Open("select * from tbProperty where TypeName ='" & Replace(Me.txtValue.Text, "'", "''") & "'", con)
                 ' Any error raised by the lookup is swallowed by the empty Catch and the add goes
                 ' ahead. The match is exact against the trimmed name.
                 If rec3.Fields(1).Value = Trim(txtValue.Text) Then
@@ -267,7 +261,6 @@ Public Class frmNew
             rec4.AddNew()
             ' Unit ids use second plus 10 where property ids use second plus 13, so in the same
             ' second the last pair differs by 3 (30 s gives "40" here, "43" above).
-            strID = CStr(Day(Date.Today) + 10) & CStr(Minute(DateTime.Now) + 10) & CStr(Hour(DateTime.Now) + 10) & CStr(Second(DateTime.Now) + 10)
             rec4.Fields(0).Value = CStr(Day(Date.Today) + 10) & CStr(Minute(DateTime.Now) + 10) & CStr(Hour(DateTime.Now) + 10) & CStr(Second(DateTime.Now) + 10)
             rec4.Fields(1).Value = txtUnitValue.Text
             rec4.Fields(4).Value = "0"
@@ -281,7 +274,6 @@ Public Class frmNew
             rec5 = New Recordset
             rec5.Open("Select * from tbUserUnits", con, LockType.Optimistic, CommandType.Text)
             rec5.AddNew()
-            strID = CStr(Day(Date.Today) + 10) & CStr(Minute(DateTime.Now) + 10) & CStr(Hour(DateTime.Now) + 10) & CStr(Second(DateTime.Now) + 10)
             rec5.Fields(0).Value = rec4.Fields(0).Value
             rec5.Fields(1).Value = txtUnitValue.Text
             rec5.Fields(4).Value = "0"
@@ -307,23 +299,20 @@ Public Class frmNew
         If rbutUnit.Checked = True Then
             ' In Unit mode the same box holds the factor, so here it must be a number other than 0.
             If Len(Trim(txtUnitValue.Text)) = 0 Or IsNumeric(txtUnitValue.Text) = False Or Val(txtUnitValue.Text) = 0 Then
-                MsgBox("Invalid Base Unit", 16, "EngCalc - CYVELOR Tech")
+                MsgBox("Invalid Base Unit", MsgBoxStyle.Critical, "EngCalc - CYVELOR Tech")
                 txtUnitValue.Focus()
                 Exit Sub
             End If
 
             If Len(Trim(txtValue.Text)) = 0 Or IsNumeric(txtValue.Text) = True Then
-                MsgBox("Invalid Unit Name", 16, "EngCalc - CYVELOR Tech")
+                MsgBox("Invalid Unit Name", MsgBoxStyle.Critical, "EngCalc - CYVELOR Tech")
                 txtValue.Focus()
                 Exit Sub
             End If
 
-            Dim TypeNm As String
-            TypeNm = Me.txtValue.Text
-
             Try
                 rec3 = New Recordset
-                rec3.Open("select * from tbUnits where UName='" & Replace(TypeNm, "'", "''") & "'", con)
+                rec3.Open("select * from tbUnits where UName='" & Replace(Me.txtValue.Text, "'", "''") & "'", con)
                 If rec3.Fields(1).Value = Trim(txtValue.Text) Then
                     MsgBox("Unit already exists", MsgBoxStyle.Exclamation, "EngCalc - CYVELOR Tech")
                     Me.txtValue.Focus()
@@ -335,30 +324,26 @@ Public Class frmNew
             rec1 = New Recordset
             rec1.Open("Select * from tbUnits", con, LockType.Optimistic, CommandType.Text)
             rec1.AddNew()
-            strID = CStr(Day(Date.Today) + 10) & CStr(Minute(DateTime.Now) + 10) & CStr(Hour(DateTime.Now) + 10) & CStr(Second(DateTime.Now) + 10)
             rec1.Fields(0).Value = CStr(Day(Date.Today) + 10) & CStr(Minute(DateTime.Now) + 10) & CStr(Hour(DateTime.Now) + 10) & CStr(Second(DateTime.Now) + 10)
             rec1.Fields(1).Value = txtValue.Text
             rec1.Fields(4).Value = "0"
             ' Stores the id of the selected property.
             rec1.Fields(3).Value = CStr(cbProperty.SelectedValue)
-            Dim strProperty As String
+            Dim strFactor As String
             ' With no unit selected the value is Nothing. Leaving here drops the tbUnits row started
             ' above unsaved, and keeps the inputs.
             If Len(Trim(CStr(Me.cbUnit.SelectedValue))) = 0 Then
-                MsgBox("Select a Unit from the list Below", 16, "EngCalc - CYVELOR Tech")
+                MsgBox("Select a Unit from the list Below", MsgBoxStyle.Critical, "EngCalc - CYVELOR Tech")
                 rec1.Close()
                 rec3.Close()
                 Exit Sub
             Else
-                Dim N1 As String
-                N1 = Me.cbUnit.SelectedValue.ToString
-
                 rec2 = New Recordset
-                rec2.Open("select * from tbUnits where UID ='" & Replace(N1, "'", "''") & "'", con, LockType.Optimistic, CommandType.Text)
-                strProperty = rec2.Fields(2).Value
+                rec2.Open("select * from tbUnits where UID ='" & Replace(Me.cbUnit.SelectedValue.ToString, "'", "''") & "'", con, LockType.Optimistic, CommandType.Text)
+                strFactor = rec2.Fields(2).Value
                 ' The new factor is the chosen unit's stored factor divided by the entered value.
                 ' With a stored factor of 1 and 1000 entered, 0.001 is saved as text.
-                dblUnitVal = CDbl(strProperty) / CDbl(txtUnitValue.Text)
+                dblUnitVal = CDbl(strFactor) / CDbl(txtUnitValue.Text)
                 rec1.Fields(2).Value = dblUnitVal.ToString
                 rec1.Update()
 
