@@ -6,13 +6,13 @@ Public Class frmUnitConvert
     Inherits System.Windows.Forms.Form
 
     Private Sub cbProperty_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbProperty.SelectedIndexChanged, cbProperty.SelectionChangeCommitted
-        Dim ua As String
-        ua = cbProperty.SelectedValue.ToString
+        Dim strPropID As String
+        strPropID = cbProperty.SelectedValue.ToString
         Module2.rec1 = New InTheHand.AdoceNet.Recordset
         Module2.rec2 = New InTheHand.AdoceNet.Recordset
-        ' The unit list is loaded under SID(ua), so properties that share rows show the same
-        ' units.
-        Module2.rec1.Open("select * from tbUnits where PropId= '" & Replace(SID(ua), "'", "''") & "'", Module2.con)
+        ' The unit list is loaded under SID(strPropID), so properties that share rows show the
+        ' same units.
+        Module2.rec1.Open("select * from tbUnits where PropId= '" & Replace(SID(strPropID), "'", "''") & "'", Module2.con)
         lstUnitFrm.Items.Clear()
         lstUnitTo.Items.Clear()
         Do While Not rec1.EOF()
@@ -55,9 +55,9 @@ Public Class frmUnitConvert
     End Function
     Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
         strformName = "f"
-        Dim cff As New frmHelp()
-        cff.LblTitle.Text = "Unit Converter"
-        cff.Show()
+        Dim frmHelp1 As New frmHelp()
+        frmHelp1.LblTitle.Text = "Unit Converter"
+        frmHelp1.Show()
     End Sub
 
     ''' <summary>
@@ -65,27 +65,19 @@ Public Class frmUnitConvert
     ''' selections change.
     ''' </summary>
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
-        Dim ipt As Integer
-        Dim ipf As Integer
-        Dim FromT As String
-        Dim ToT As String
         If Len(Trim(txtInput.Text)) = 0 Or IsNumeric(txtInput.Text) = False Then
             MsgBox("Invalid Input", MsgBoxStyle.Exclamation, "EngCalc1.1-CYVELOR Technologies")
             Exit Sub
         End If
-        FromT = lstUnitTo.Text
-        ToT = lstUnitFrm.Text
-        ipt = lstUnitTo.SelectedIndex
-        ipf = lstUnitFrm.SelectedIndex
         ' Because both lists hold identical items, swapping indices swaps units. A list with no
         ' selection passes -1 to the other list, and cmdCalc then reports the missing unit.
-        swap1(ipt, ipf)
+        SwapUnits(lstUnitTo.SelectedIndex, lstUnitFrm.SelectedIndex)
         cmdCalc_Click(sender, e)
     End Sub
     ''' <summary>
     ''' Each assignment fires SelectedIndexChanged, which clears txtOutput before the recalculation.
     ''' </summary>
-    Private Sub swap1(ByVal a As Integer, ByVal b As Integer)
+    Private Sub SwapUnits(ByVal a As Integer, ByVal b As Integer)
 
 
         lstUnitTo.SelectedIndex = b
@@ -94,9 +86,9 @@ Public Class frmUnitConvert
     End Sub
     Private Sub cmdCalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCalc.Click
         Dim Uunit1, Uunit2, FromT, ToT As String
-        Dim propvalue1, propvalue2, ua As String
+        Dim strPropID As String
 
-        ua = cbProperty.SelectedValue.ToString
+        strPropID = cbProperty.SelectedValue.ToString
         ' A blank or non-numeric input is rejected before any database lookup.
         If Len(Trim(txtInput.Text)) = 0 Or IsNumeric(txtInput.Text) = False Then
             MsgBox("Invalid Input", MsgBoxStyle.Exclamation, "EngCalc1.1-CYVELOR Technologies")
@@ -117,19 +109,19 @@ Public Class frmUnitConvert
         ToT = lstUnitTo.SelectedItem.ToString
 
         Module2.rec1 = New InTheHand.AdoceNet.Recordset
-        ' The units were listed under SID(ua), so they are looked up there too.
-        Module2.rec1.Open("select * from tbUnits where UName='" & Replace(FromT, "'", "''") & "' and  PropID ='" & Replace(SID(ua), "'", "''") & "'", Module2.con)
+        ' The units were listed under SID(strPropID), so they are looked up there too.
+        Module2.rec1.Open("select * from tbUnits where UName='" & Replace(FromT, "'", "''") & "' and  PropID ='" & Replace(SID(strPropID), "'", "''") & "'", Module2.con)
 
         ' Fields(1) is the unit name, which DoConvert uses again as its UName key.
         Uunit1 = rec1.Fields(1).Value
         rec1.Close()
         Module2.rec2 = New InTheHand.AdoceNet.Recordset
-        Module2.rec2.Open("select * from tbUnits where UName='" & Replace(ToT, "'", "''") & "' and  PropID ='" & Replace(SID(ua), "'", "''") & "'", Module2.con)
+        Module2.rec2.Open("select * from tbUnits where UName='" & Replace(ToT, "'", "''") & "' and  PropID ='" & Replace(SID(strPropID), "'", "''") & "'", Module2.con)
         Uunit2 = rec2.Fields(1).Value
         rec2.Close()
 
         ' These property ids skip DoConvert and use the fixed temperature formulas below.
-        If ua = "1021" Or ua = "1015" Or ua = "1017" Or ua = "1020" Then
+        If strPropID = "1021" Or strPropID = "1015" Or strPropID = "1017" Or strPropID = "1020" Then
 
             ' special conversion for temperature
             If lstUnitFrm.Text = "Fahrenheit" Or lstUnitFrm.Text = "ºF" Then
@@ -261,18 +253,18 @@ Public Class frmUnitConvert
     ''' and a To value of 1000, an input of 2.5 gives 2500. A zero From value gives Infinity or NaN
     ''' rather than an error. InData is a Single, so text passed in is converted on entry.
     ''' </summary>
-    Public Function DoConvert(ByVal InData As Single, ByVal FromIndex As String, ByVal ToIndex As String) As Single
+    Public Function DoConvert(ByVal InData As Single, ByVal FromUnit As String, ByVal ToUnit As String) As Single
         Dim TypeFrom, TypeTo, ToValue As Single
-        Dim ua As String
-        ua = cbProperty.SelectedValue.ToString
+        Dim strPropID As String
+        strPropID = cbProperty.SelectedValue.ToString
         Module2.rec1 = New InTheHand.AdoceNet.Recordset
         Module2.rec2 = New InTheHand.AdoceNet.Recordset
-        Module2.rec1.Open("select * from tbUnits where UName = '" & Replace(FromIndex, "'", "''") & "' and  PropID ='" & Replace(SID(ua), "'", "''") & "'", Module2.con)
+        Module2.rec1.Open("select * from tbUnits where UName = '" & Replace(FromUnit, "'", "''") & "' and  PropID ='" & Replace(SID(strPropID), "'", "''") & "'", Module2.con)
         TypeFrom = rec1.Fields(2).Value
-        Module2.rec2.Open("select * from tbUnits where UName = '" & Replace(ToIndex, "'", "''") & "' and  PropID ='" & Replace(SID(ua), "'", "''") & "'", Module2.con)
+        Module2.rec2.Open("select * from tbUnits where UName = '" & Replace(ToUnit, "'", "''") & "' and  PropID ='" & Replace(SID(strPropID), "'", "''") & "'", Module2.con)
         TypeTo = rec2.Fields(2).Value
         ' The result is held in a Single, so only about seven significant digits survive.
-        ToValue = CSng(InData * TypeTo / TypeFrom)
+        ToValue = InData * TypeTo / TypeFrom
         ToValue = Math.Round(ToValue, 15)
         DoConvert = ToValue
 
@@ -305,7 +297,7 @@ Public Class frmUnitConvert
     ''' <summary>
     ''' Binds the property list from tbProperty when the form loads, and again each time the form
     ''' gets focus (on the desktop the focus goes to one of its controls instead). SelectedValue
-    ''' then returns PropId, which every lookup uses as ua.
+    ''' then returns PropId, which every lookup uses as strPropID.
     ''' </summary>
     Private Sub frmUnitConvert_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.GotFocus, MyBase.Load
 
@@ -314,7 +306,7 @@ Public Class frmUnitConvert
         dp = New AdoceDataAdapter("select * from tbProperty", con1)
         dp.Fill(cds, "tbl_Category")
         Me.cbProperty.DisplayMember = "TypeName"
-        Me.cbProperty.ValueMember = "PropId".ToString
+        Me.cbProperty.ValueMember = "PropId"
         Me.cbProperty.DataSource = cds.Tables("tbl_Category")
 
     End Sub
