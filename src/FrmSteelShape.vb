@@ -31,7 +31,7 @@ Partial Public Class FrmSteelShape
         cboval6.SelectedIndex = objTemp
         cboval7.SelectedIndex = objTemp
     End Sub
-    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmSteelShape_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         byteitem = 0
         ' The list order fixes the PID code: item n loads rows whose PID is n + 1.
         lstProperty.Items.Add("Steel Channels (US)")

@@ -4,11 +4,7 @@
 ''' </summary>
 Public Class frmHelp
 
-    ''' <summary>
-    ''' The Handles clause, not the method name, ties this handler to cmdOK. Renaming the method is
-    ''' harmless, but removing the clause leaves the OK button doing nothing.
-    ''' </summary>
-    Private Sub cmdHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
+    Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         Me.Close()
     End Sub
 
@@ -17,7 +13,7 @@ Public Class frmHelp
     End Sub
 
     ''' <summary>
-    ''' Hide keeps this instance and its loaded text, so it can be shown again. cmdHelp_Click closes
+    ''' Hide keeps this instance and its loaded text, so it can be shown again. cmdOK_Click closes
     ''' the form instead.
     ''' </summary>
     Private Sub Form_OKClick()

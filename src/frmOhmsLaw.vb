@@ -128,16 +128,16 @@ Public Class frmOhmsLaw
 
 
     Private Sub SaveToFile()
-        Dim Header
+        Dim FileName
         Dim Findings(6) As String
         Dim MyFile As System.IO.StreamWriter
-        ' Header holds only the current second, 0 to 59, because Findings(0) is still Nothing
+        ' FileName holds only the current second, 0 to 59, because Findings(0) is still Nothing
         ' here; a save at 12:03:41 writes 41.txt.
-        Header = Findings(0) & Second(Now)
+        FileName = Findings(0) & Second(Now)
         ' The True flag appends, so saves made at the same second of different minutes go into one
         ' file, in the user's documents folder.
-        Header = System.IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), Header)
-        MyFile = New System.IO.StreamWriter(Header & ".txt", True)
+        FileName = System.IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), FileName)
+        MyFile = New System.IO.StreamWriter(FileName & ".txt", True)
         Findings(0) = "Ohm's Law"
         MyFile.WriteLine(Findings(0))
         Findings(1) = vbCr
@@ -152,7 +152,7 @@ Public Class frmOhmsLaw
         MyFile.WriteLine(Findings(5))
         ' The message box is modal and opens before Close, so buffered lines may not reach the
         ' file until the user dismisses it.
-        MsgBox("File Saved As " + Header + ".txt", MsgBoxStyle.Information, "EngCalc - CYVELOR Tech")
+        MsgBox("File Saved As " + FileName + ".txt", MsgBoxStyle.Information, "EngCalc - CYVELOR Tech")
 
         MyFile.Close()
 
