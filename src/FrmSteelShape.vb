@@ -11,25 +11,25 @@ Partial Public Class FrmSteelShape
     End Sub
 
     ''' <summary>
-    ''' objTemp holds a SelectedIndex as text. It is converted back to an integer when cbTemp
-    ''' assigns it.
+    ''' objRowIndex holds a SelectedIndex as text. It is converted back to an integer when
+    ''' cbSelectRow assigns it.
     ''' </summary>
-    Private byteitem, objTemp As String
+    Private byteitem, objRowIndex As String
     ''' <summary>
     ''' Shows the same row position in all eight lists, so every field displays one section. This
     ''' holds only while each list was filled from the same records in the same order.
     ''' </summary>
-    Private Sub cbTemp()
+    Private Sub cbSelectRow()
         ' A change of index here raises that list's own SelectedIndexChanged handler, which calls
-        ' cbTemp again with the same index.
-        cboval0.SelectedIndex = objTemp
-        cboval1.SelectedIndex = objTemp
-        cboval2.SelectedIndex = objTemp
-        cboval3.SelectedIndex = objTemp
-        cboval4.SelectedIndex = objTemp
-        cboval5.SelectedIndex = objTemp
-        cboval6.SelectedIndex = objTemp
-        cboval7.SelectedIndex = objTemp
+        ' cbSelectRow again with the same index.
+        cboval0.SelectedIndex = objRowIndex
+        cboval1.SelectedIndex = objRowIndex
+        cboval2.SelectedIndex = objRowIndex
+        cboval3.SelectedIndex = objRowIndex
+        cboval4.SelectedIndex = objRowIndex
+        cboval5.SelectedIndex = objRowIndex
+        cboval6.SelectedIndex = objRowIndex
+        cboval7.SelectedIndex = objRowIndex
     End Sub
     Private Sub FrmSteelShape_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         byteitem = 0
@@ -116,7 +116,7 @@ Partial Public Class FrmSteelShape
         End If
         ' The lists must be emptied before the fill. Otherwise the new family's rows would follow
         ' the old ones, and row positions would no longer line up across lists.
-        clsfunc()
+        cbClearLists()
         rec1 = New Recordset()
         ' PID is compared as quoted text, so byteitem is written into the query as a string such
         ' as '3'.
@@ -140,7 +140,7 @@ Partial Public Class FrmSteelShape
     ''' <summary>
     ''' Clears all eight value lists. It is called before each reload.
     ''' </summary>
-    Public Sub clsfunc()
+    Public Sub cbClearLists()
         cboval0.Items.Clear()
         cboval1.Items.Clear()
         cboval2.Items.Clear()
@@ -156,24 +156,24 @@ Partial Public Class FrmSteelShape
     ''' </summary>
     Private Sub cboval0_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval0.SelectedIndexChanged
         Try
-            objTemp = cboval0.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval0.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
 
     Private Sub cboval1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval1.SelectedIndexChanged
         Try
-            objTemp = cboval1.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval1.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
 
     Private Sub cboval2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval2.SelectedIndexChanged
         Try
-            objTemp = cboval2.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval2.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
@@ -181,8 +181,8 @@ Partial Public Class FrmSteelShape
     Private Sub cboval3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval3.SelectedIndexChanged
         Try
 
-            objTemp = cboval3.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval3.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
@@ -190,8 +190,8 @@ Partial Public Class FrmSteelShape
     Private Sub cboval4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval4.SelectedIndexChanged
         Try
 
-            objTemp = cboval4.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval4.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
@@ -199,16 +199,16 @@ Partial Public Class FrmSteelShape
     Private Sub cboval5_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval5.SelectedIndexChanged
         Try
 
-            objTemp = cboval5.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval5.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
 
     Private Sub cboval6_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval6.SelectedIndexChanged
         Try
-            objTemp = cboval6.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval6.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
@@ -216,8 +216,8 @@ Partial Public Class FrmSteelShape
     Private Sub cboval7_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval7.SelectedIndexChanged
         Try
 
-            objTemp = cboval7.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval7.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub

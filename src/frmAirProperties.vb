@@ -11,18 +11,18 @@ Partial Public Class frmAirProperties
     End Sub
 
     Dim bytSelectItem As String
-    Dim objTemp As Object
+    Dim objRowIndex As Object
 
-    Private Sub cbTemp()
+    Private Sub cbSelectRow()
         ' Every combo box is filled from the same recordset in the same order, so a given index is
         ' the same table row in each box. Selecting that index in all five keeps one row on
         ' screen. Setting a box here can raise its SelectedIndexChanged handler, which calls back
         ' here with the same index.
-        cboval0.SelectedIndex = objTemp
-        cboval1.SelectedIndex = objTemp
-        cboval2.SelectedIndex = objTemp
-        cboval3.SelectedIndex = objTemp
-        cboval4.SelectedIndex = objTemp
+        cboval0.SelectedIndex = objRowIndex
+        cboval1.SelectedIndex = objRowIndex
+        cboval2.SelectedIndex = objRowIndex
+        cboval3.SelectedIndex = objRowIndex
+        cboval4.SelectedIndex = objRowIndex
     End Sub
 
     Private Sub frmAirProperties_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -66,13 +66,13 @@ Partial Public Class frmAirProperties
         End If
         ' Lists are cleared before the refill, so switching tables does not append the new rows
         ' after the old ones. Only the visible boxes 0 to 4 are cleared.
-        Call clsCMD()
+        Call cbClearLists()
         rec1 = New InTheHand.AdoceNet.Recordset
         rec1.Open("select * from PropAir where PID= '" & bytSelectItem & "'", con)
         Do While rec1.EOF = False
 
             ' Field 0 is skipped, and fields 1 to 8 go to cboval0 to cboval7 in order. Changing
-            ' this mapping breaks the index alignment that cbTemp relies on.
+            ' this mapping breaks the index alignment that cbSelectRow relies on.
             cboval0.Items.Add(rec1.Fields(1).Value)
             cboval1.Items.Add(rec1.Fields(2).Value)
             cboval2.Items.Add(rec1.Fields(3).Value)
@@ -136,7 +136,7 @@ Partial Public Class frmAirProperties
     Private Sub cboval7_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval7.GotFocus
     End Sub
 
-    Sub clsCMD()
+    Sub cbClearLists()
         If cboval0.Visible = True Then cboval0.Items.Clear()
         If cboval1.Visible = True Then cboval1.Items.Clear()
         If cboval2.Visible = True Then cboval2.Items.Clear()
@@ -249,8 +249,8 @@ Partial Public Class frmAirProperties
         Try
             ' Setting a box to an index past its item count throws. The catch drops the error, and
             ' the boxes after the failing one keep their old selection.
-            objTemp = cboval0.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval0.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
@@ -266,8 +266,8 @@ Partial Public Class frmAirProperties
 
     Private Sub cboval1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval1.SelectedIndexChanged
         Try
-            objTemp = cboval1.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval1.SelectedIndex
+            cbSelectRow()
         Catch
 
         End Try
@@ -276,8 +276,8 @@ Partial Public Class frmAirProperties
 
     Private Sub cboval2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval2.SelectedIndexChanged
         Try
-            objTemp = cboval2.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval2.SelectedIndex
+            cbSelectRow()
         Catch
 
         End Try
@@ -285,8 +285,8 @@ Partial Public Class frmAirProperties
 
     Private Sub cboval3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval3.SelectedIndexChanged
         Try
-            objTemp = cboval3.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval3.SelectedIndex
+            cbSelectRow()
         Catch
 
         End Try
@@ -294,8 +294,8 @@ Partial Public Class frmAirProperties
 
     Private Sub cboval4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval4.SelectedIndexChanged
         Try
-            objTemp = cboval4.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval4.SelectedIndex
+            cbSelectRow()
         Catch
 
         End Try

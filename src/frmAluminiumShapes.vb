@@ -3,22 +3,23 @@ Public Class frmAluminiumShapes
     ''' Holds the family code, 1 to 5, as text for the PID filter.
     ''' </summary>
     Dim bytSelectItem As String
-    Dim objTemp As Object
+    Dim objRowIndex As Object
 
     ''' <summary>
-    ''' Copies the shared index in objTemp to all eight lists. Each assignment raises that list's
-    ''' SelectedIndexChanged, which calls back here with the same index. The nesting stops because a
-    ''' list already at that index raises no further event. A value of -1 clears every selection.
+    ''' Copies the shared index in objRowIndex to all eight lists. Each assignment raises that
+    ''' list's SelectedIndexChanged, which calls back here with the same index. The nesting stops
+    ''' because a list already at that index raises no further event. A value of -1 clears every
+    ''' selection.
     ''' </summary>
-    Private Sub cbTemp()
-        cboval7.SelectedIndex = objTemp
-        cboval0.SelectedIndex = objTemp
-        cboval1.SelectedIndex = objTemp
-        cboval2.SelectedIndex = objTemp
-        cboval3.SelectedIndex = objTemp
-        cboval4.SelectedIndex = objTemp
-        cboval5.SelectedIndex = objTemp
-        cboval6.SelectedIndex = objTemp
+    Private Sub cbSelectRow()
+        cboval7.SelectedIndex = objRowIndex
+        cboval0.SelectedIndex = objRowIndex
+        cboval1.SelectedIndex = objRowIndex
+        cboval2.SelectedIndex = objRowIndex
+        cboval3.SelectedIndex = objRowIndex
+        cboval4.SelectedIndex = objRowIndex
+        cboval5.SelectedIndex = objRowIndex
+        cboval6.SelectedIndex = objRowIndex
 
     End Sub
     Private Sub frmAluminiumShapes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -39,8 +40,8 @@ Public Class frmAluminiumShapes
         Try
             ' Any exception raised while the other lists follow this index is caught here, so the
             ' handler still returns normally.
-            objTemp = cboval0.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval0.SelectedIndex
+            cbSelectRow()
 
         Catch
         End Try
@@ -53,8 +54,8 @@ Public Class frmAluminiumShapes
     Private Sub cboval1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval1.SelectedIndexChanged
 
         Try
-            objTemp = cboval1.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval1.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
@@ -66,8 +67,8 @@ Public Class frmAluminiumShapes
     Private Sub cboval2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval2.SelectedIndexChanged
 
         Try
-            objTemp = cboval2.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval2.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
@@ -79,8 +80,8 @@ Public Class frmAluminiumShapes
     Private Sub cboval3_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval3.SelectedIndexChanged
 
         Try
-            objTemp = cboval3.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval3.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
@@ -92,8 +93,8 @@ Public Class frmAluminiumShapes
     Private Sub cboval4_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval4.SelectedIndexChanged
 
         Try
-            objTemp = cboval4.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval4.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
@@ -105,8 +106,8 @@ Public Class frmAluminiumShapes
     Private Sub cboval5_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval5.SelectedIndexChanged
 
         Try
-            objTemp = cboval5.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval5.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
@@ -119,8 +120,8 @@ Public Class frmAluminiumShapes
 
 
         Try
-            objTemp = cboval6.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval6.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
@@ -132,8 +133,8 @@ Public Class frmAluminiumShapes
     Private Sub cboval7_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval7.SelectedIndexChanged
 
         Try
-            objTemp = cboval7.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval7.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
@@ -146,7 +147,7 @@ Public Class frmAluminiumShapes
     Private Sub lstProperty_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstProperty.Click
 
     End Sub
-    Sub clsCMD()
+    Sub cbClearLists()
         ' An error on one list moves on to the next statement, so every list still gets cleared.
         On Error Resume Next
         cboval0.Items.Clear() : cboval0.Text = ""
@@ -311,11 +312,11 @@ Public Class frmAluminiumShapes
 
         ' The lists are emptied before the reload so items from the previous family do not shift
         ' the row indexes.
-        clsCMD()
+        cbClearLists()
         rec1.Open("select * from PropALUShapes where PID= '" & bytSelectItem & "'", con)
 
         ' Each row adds one item to every list, including cboval7 when it is hidden, so item n in
-        ' any list belongs to the same section row. The index sync in cbTemp depends on this.
+        ' any list belongs to the same section row. The index sync in cbSelectRow depends on this.
         Do While Not rec1.EOF
             cboval0.Items.Add((rec1.Fields(1).Value))
             cboval1.Items.Add((rec1.Fields(2).Value))

@@ -12,18 +12,18 @@ Public Class frmIECFrame
     ''' Holds the row index last chosen in any box. It is kept as Object, so it is converted to
     ''' Integer when assigned to SelectedIndex.
     ''' </summary>
-    Dim objTemp As Object
+    Dim objRowIndex As Object
     ''' <summary>
     ''' Moves boxes cboval0 to cboval5 to the same row. Each assignment raises that box's
     ''' SelectedIndexChanged, which calls back here with the same index. cboval6 is not moved.
     ''' </summary>
-    Private Sub cbTemp()
-        cboval0.SelectedIndex = objTemp
-        cboval1.SelectedIndex = objTemp
-        cboval2.SelectedIndex = objTemp
-        cboval3.SelectedIndex = objTemp
-        cboval4.SelectedIndex = objTemp
-        cboval5.SelectedIndex = objTemp
+    Private Sub cbSelectRow()
+        cboval0.SelectedIndex = objRowIndex
+        cboval1.SelectedIndex = objRowIndex
+        cboval2.SelectedIndex = objRowIndex
+        cboval3.SelectedIndex = objRowIndex
+        cboval4.SelectedIndex = objRowIndex
+        cboval5.SelectedIndex = objRowIndex
     End Sub
 
     Private Sub frmIECFrame_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -47,16 +47,16 @@ Public Class frmIECFrame
     End Sub
 
     Private Sub cboval0_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval0.SelectedIndexChanged
-        ' An exception from cbTemp is swallowed, leaving whichever boxes were already moved.
+        ' An exception from cbSelectRow is swallowed, leaving whichever boxes were already moved.
         Try
-            objTemp = cboval0.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval0.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
     Private Sub cboval0_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval0.GotFocus
     End Sub
-    Public Sub clsCMD()
+    Public Sub cbClearLists()
         cboval0.Items.Clear()
         cboval1.Items.Clear()
         cboval2.Items.Clear()
@@ -101,8 +101,8 @@ Public Class frmIECFrame
 
     Private Sub cboval1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval1.SelectedIndexChanged
         Try
-            objTemp = cboval1.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval1.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
@@ -111,8 +111,8 @@ Public Class frmIECFrame
     End Sub
     Private Sub cboval2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval2.SelectedIndexChanged
         Try
-            objTemp = cboval2.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval2.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
@@ -122,8 +122,8 @@ Public Class frmIECFrame
 
     Private Sub cboval3_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval3.SelectedIndexChanged
         Try
-            objTemp = cboval3.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval3.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
@@ -133,8 +133,8 @@ Public Class frmIECFrame
 
     Private Sub cboval4_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval4.SelectedIndexChanged
         Try
-            objTemp = cboval4.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval4.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
@@ -144,8 +144,8 @@ Public Class frmIECFrame
 
     Private Sub cboval5_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval5.SelectedIndexChanged
         Try
-            objTemp = cboval5.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval5.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub

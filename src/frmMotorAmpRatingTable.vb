@@ -13,22 +13,22 @@ Public Class frmMotorAmpRatingTable
     ''' <summary>
     ''' Holds the shared row index, or -1 when nothing is selected.
     ''' </summary>
-    Dim objTemp
+    Dim objRowIndex
 
     ''' <summary>
-    ''' Moves every list to row objTemp. Each assignment that changes an index raises that list's
-    ''' SelectedIndexChanged, which calls back here with the same value; the calls stop once every
-    ''' list already shows that row.
+    ''' Moves every list to row objRowIndex. Each assignment that changes an index raises that
+    ''' list's SelectedIndexChanged, which calls back here with the same value; the calls stop once
+    ''' every list already shows that row.
     ''' </summary>
-    Private Sub cbTemp()
-        cboval7.SelectedIndex = objTemp
-        cboval0.SelectedIndex = objTemp
-        cboval1.SelectedIndex = objTemp
-        cboval2.SelectedIndex = objTemp
-        cboval3.SelectedIndex = objTemp
-        cboval4.SelectedIndex = objTemp
-        cboval5.SelectedIndex = objTemp
-        cboval6.SelectedIndex = objTemp
+    Private Sub cbSelectRow()
+        cboval7.SelectedIndex = objRowIndex
+        cboval0.SelectedIndex = objRowIndex
+        cboval1.SelectedIndex = objRowIndex
+        cboval2.SelectedIndex = objRowIndex
+        cboval3.SelectedIndex = objRowIndex
+        cboval4.SelectedIndex = objRowIndex
+        cboval5.SelectedIndex = objRowIndex
+        cboval6.SelectedIndex = objRowIndex
     End Sub
 
  
@@ -38,15 +38,15 @@ Public Class frmMotorAmpRatingTable
     ''' </summary>
     Private Sub cboval0_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval0.SelectedIndexChanged
         Try
-            objTemp = cboval0.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval0.SelectedIndex
+            cbSelectRow()
         Catch ex As Exception
         End Try
     End Sub
 
     ''' <summary>
     ''' Each record adds one item to every list, so item i in all eight lists comes from the same
-    ''' row; cbTemp relies on this alignment.
+    ''' row; cbSelectRow relies on this alignment.
     ''' </summary>
     Private Sub frmMotorAmpRatingTable_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         rec1 = New InTheHand.AdoceNet.Recordset
@@ -72,8 +72,8 @@ Public Class frmMotorAmpRatingTable
 
     Private Sub cboval1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval1.SelectedIndexChanged
         Try
-            objTemp = cboval1.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval1.SelectedIndex
+            cbSelectRow()
         Catch ex As Exception
         End Try
     End Sub
@@ -81,8 +81,8 @@ Public Class frmMotorAmpRatingTable
     End Sub
     Private Sub cboval2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval2.SelectedIndexChanged
         Try
-            objTemp = cboval2.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval2.SelectedIndex
+            cbSelectRow()
         Catch ex As Exception
         End Try
     End Sub
@@ -90,8 +90,8 @@ Public Class frmMotorAmpRatingTable
     End Sub
     Private Sub cboval3_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval3.SelectedIndexChanged
         Try
-            objTemp = cboval3.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval3.SelectedIndex
+            cbSelectRow()
         Catch ex As Exception
         End Try
     End Sub
@@ -99,8 +99,8 @@ Public Class frmMotorAmpRatingTable
     End Sub
     Private Sub cboval4_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval4.SelectedIndexChanged
         Try
-            objTemp = cboval4.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval4.SelectedIndex
+            cbSelectRow()
         Catch ex As Exception
         End Try
     End Sub
@@ -108,8 +108,8 @@ Public Class frmMotorAmpRatingTable
     End Sub
     Private Sub cboval5_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval5.SelectedIndexChanged
         Try
-            objTemp = cboval5.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval5.SelectedIndex
+            cbSelectRow()
         Catch ex As Exception
         End Try
     End Sub
@@ -117,8 +117,8 @@ Public Class frmMotorAmpRatingTable
     End Sub
     Private Sub cboval6_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval6.SelectedIndexChanged
         Try
-            objTemp = cboval6.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval6.SelectedIndex
+            cbSelectRow()
         Catch ex As Exception
         End Try
     End Sub
@@ -127,8 +127,8 @@ Public Class frmMotorAmpRatingTable
     
     Private Sub cboval7_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval7.SelectedIndexChanged
         Try
-            objTemp = cboval7.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval7.SelectedIndex
+            cbSelectRow()
         Catch ex As Exception
         End Try
     End Sub
@@ -139,7 +139,7 @@ Public Class frmMotorAmpRatingTable
     ''' Leaves all lists empty, so the linked selection has nothing to move until the lists are
     ''' filled again.
     ''' </summary>
-    Public Sub clsCMD()
+    Public Sub cbClearLists()
         cboval0.Items.Clear()
         cboval1.Items.Clear()
         cboval2.Items.Clear()

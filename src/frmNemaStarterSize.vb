@@ -12,20 +12,20 @@ Public Class frmNemaStarterSize
 
     End Sub
 
-    Dim objTemp As Object
+    Dim objRowIndex As Object
     ''' <summary>
-    ''' Sets every column to the row held in objTemp. Each changed index raises that combo's
+    ''' Sets every column to the row held in objRowIndex. Each changed index raises that combo's
     ''' SelectedIndexChanged, which calls back here with the same row. The nesting stops because
     ''' assigning an unchanged index raises no event.
     ''' </summary>
-    Private Sub cbTemp()
-        cboval0.SelectedIndex = objTemp
-        cboval1.SelectedIndex = objTemp
-        cboval2.SelectedIndex = objTemp
-        cboval3.SelectedIndex = objTemp
-        cboval4.SelectedIndex = objTemp
-        cboval5.SelectedIndex = objTemp
-        cboval6.SelectedIndex = objTemp
+    Private Sub cbSelectRow()
+        cboval0.SelectedIndex = objRowIndex
+        cboval1.SelectedIndex = objRowIndex
+        cboval2.SelectedIndex = objRowIndex
+        cboval3.SelectedIndex = objRowIndex
+        cboval4.SelectedIndex = objRowIndex
+        cboval5.SelectedIndex = objRowIndex
+        cboval6.SelectedIndex = objRowIndex
 
     End Sub
     ''' <summary>
@@ -33,50 +33,50 @@ Public Class frmNemaStarterSize
     ''' </summary>
     Private Sub cboval0_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval0.SelectedIndexChanged
         Try
-            objTemp = cboval0.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval0.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
     Private Sub cboval1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval1.SelectedIndexChanged
         Try
-            objTemp = cboval1.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval1.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
     Private Sub cboval2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval2.SelectedIndexChanged
         Try
-            objTemp = cboval2.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval2.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
     Private Sub cboval3_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval3.SelectedIndexChanged
         Try
-            objTemp = cboval3.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval3.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
     Private Sub cboval4_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval4.SelectedIndexChanged
         Try
-            objTemp = cboval4.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval4.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
     Private Sub cboval5_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval5.SelectedIndexChanged
         Try
-            objTemp = cboval5.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval5.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
     Private Sub cboval6_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval6.SelectedIndexChanged
         Try
-            objTemp = cboval6.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval6.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub

@@ -16,10 +16,10 @@ Partial Public Class frmPipeSizingProp
     ''' </summary>
     Dim bytSelectItem As Integer
     ''' <summary>
-    ''' Row index shared between the combo handlers and cbTemp. It is Object, so it is converted
-    ''' when assigned back to SelectedIndex.
+    ''' Row index shared between the combo handlers and cbSelectRow. It is Object, so it is
+    ''' converted when assigned back to SelectedIndex.
     ''' </summary>
-    Dim objTemp As Object
+    Dim objRowIndex As Object
 
 
     ''' <summary>
@@ -28,23 +28,23 @@ Partial Public Class frmPipeSizingProp
     ''' so index n in any combo is record n. Each assignment can raise that combo's
     ''' SelectedIndexChanged, which calls back here with the same index.
     ''' </summary>
-    Private Sub cbTemp()
-        cboval0.selectedindex = objTemp
-        cboval1.selectedindex = objTemp
-        cboval2.selectedindex = objTemp
-        cboval3.selectedindex = objTemp
-        cboval4.selectedindex = objTemp
-        cboval5.selectedindex = objTemp
-        cboval6.selectedindex = objTemp
-        cboval7.selectedindex = objTemp
-        cboval8.selectedindex = objTemp
-        cboval9.selectedindex = objTemp
-        cboval10.selectedindex = objTemp
-        cboval11.selectedindex = objTemp
-        cboval12.selectedindex = objTemp
-        cboval13.selectedindex = objTemp
-        cboval14.selectedindex = objTemp
-        cboval15.selectedindex = objTemp
+    Private Sub cbSelectRow()
+        cboval0.selectedindex = objRowIndex
+        cboval1.selectedindex = objRowIndex
+        cboval2.selectedindex = objRowIndex
+        cboval3.selectedindex = objRowIndex
+        cboval4.selectedindex = objRowIndex
+        cboval5.selectedindex = objRowIndex
+        cboval6.selectedindex = objRowIndex
+        cboval7.selectedindex = objRowIndex
+        cboval8.selectedindex = objRowIndex
+        cboval9.selectedindex = objRowIndex
+        cboval10.selectedindex = objRowIndex
+        cboval11.selectedindex = objRowIndex
+        cboval12.selectedindex = objRowIndex
+        cboval13.selectedindex = objRowIndex
+        cboval14.selectedindex = objRowIndex
+        cboval15.selectedindex = objRowIndex
 
     End Sub
 
@@ -55,9 +55,9 @@ Partial Public Class frmPipeSizingProp
 Private Sub cboval0_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval0.selectedindexchanged
         Try
             ' The index is held in an Object field and converted back to an integer when assigned
-            ' to SelectedIndex in cbTemp.
-            objTemp = cboval0.selectedindex
-            Call cbTemp()
+            ' to SelectedIndex in cbSelectRow.
+            objRowIndex = cboval0.selectedindex
+            Call cbSelectRow()
         Catch
             ' Any exception, such as an index outside a shorter combo's item list, is swallowed
             ' here. Combos after the one that failed keep their previous selection.
@@ -73,8 +73,8 @@ Private Sub cboval0_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs
 
 Private Sub cboval1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval1.selectedindexchanged
         Try
-            objTemp = cboval1.selectedindex
-            Call cbTemp()
+            objRowIndex = cboval1.selectedindex
+            Call cbSelectRow()
         Catch
             Exit Sub
         End Try
@@ -86,8 +86,8 @@ Private Sub cboval1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs
 
 Private Sub cboval2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval2.selectedindexchanged
         Try
-            objTemp = cboval2.selectedindex
-            Call cbTemp()
+            objRowIndex = cboval2.selectedindex
+            Call cbSelectRow()
         Catch
             Exit Sub
         End Try
@@ -99,8 +99,8 @@ Private Sub cboval2_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs
 
 Private Sub cboval3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval3.selectedindexchanged
         Try
-            objTemp = cboval3.selectedindex
-            Call cbTemp()
+            objRowIndex = cboval3.selectedindex
+            Call cbSelectRow()
         Catch
             Exit Sub
         End Try
@@ -112,8 +112,8 @@ Private Sub cboval3_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs
 
 Private Sub cboval4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval4.selectedindexchanged
         Try
-            objTemp = cboval4.selectedindex
-            Call cbTemp()
+            objRowIndex = cboval4.selectedindex
+            Call cbSelectRow()
         Catch
             Exit Sub
         End Try
@@ -125,8 +125,8 @@ Private Sub cboval4_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs
 
 Private Sub cboval5_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval5.selectedindexchanged
         Try
-            objTemp = cboval5.selectedindex
-            Call cbTemp()
+            objRowIndex = cboval5.selectedindex
+            Call cbSelectRow()
         Catch
             Exit Sub
         End Try
@@ -138,8 +138,8 @@ Private Sub cboval5_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs
 
 Private Sub cboval6_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval6.selectedindexchanged
         Try
-            objTemp = cboval6.selectedindex
-            Call cbTemp()
+            objRowIndex = cboval6.selectedindex
+            Call cbSelectRow()
         Catch
             Exit Sub
         End Try
@@ -151,8 +151,8 @@ Private Sub cboval6_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs
 
 Private Sub cboval7_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval7.selectedindexchanged
         Try
-            objTemp = cboval7.selectedindex
-            Call cbTemp()
+            objRowIndex = cboval7.selectedindex
+            Call cbSelectRow()
         Catch
             Exit Sub
         End Try
@@ -164,8 +164,8 @@ Private Sub cboval7_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs
 
 Private Sub cboval8_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval8.selectedindexchanged
         Try
-            objTemp = cboval8.selectedindex
-            Call cbTemp()
+            objRowIndex = cboval8.selectedindex
+            Call cbSelectRow()
         Catch
             Exit Sub
         End Try
@@ -177,8 +177,8 @@ Private Sub cboval8_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs
 
 Private Sub cboval9_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval9.selectedindexchanged
         Try
-            objTemp = cboval9.selectedindex
-            Call cbTemp()
+            objRowIndex = cboval9.selectedindex
+            Call cbSelectRow()
         Catch
             Exit Sub
         End Try
@@ -190,8 +190,8 @@ Private Sub cboval9_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs
 
 Private Sub cboval10_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval10.selectedindexchanged
         Try
-            objTemp = cboval10.selectedindex
-            Call cbTemp()
+            objRowIndex = cboval10.selectedindex
+            Call cbSelectRow()
         Catch
             Exit Sub
         End Try
@@ -203,8 +203,8 @@ Private Sub cboval10_GotFocus(ByVal sender As Object, ByVal e As System.EventArg
 
 Private Sub cboval11_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval11.selectedindexchanged
         Try
-            objTemp = cboval11.selectedindex
-            Call cbTemp()
+            objRowIndex = cboval11.selectedindex
+            Call cbSelectRow()
         Catch
             Exit Sub
         End Try
@@ -216,8 +216,8 @@ Private Sub cboval11_GotFocus(ByVal sender As Object, ByVal e As System.EventArg
 
 Private Sub cboval12_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval12.selectedindexchanged
         Try
-            objTemp = cboval12.selectedindex
-            Call cbTemp()
+            objRowIndex = cboval12.selectedindex
+            Call cbSelectRow()
         Catch
             Exit Sub
         End Try
@@ -229,8 +229,8 @@ Private Sub cboval12_GotFocus(ByVal sender As Object, ByVal e As System.EventArg
 
 Private Sub cboval13_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval13.selectedindexchanged
         Try
-            objTemp = cboval13.selectedindex
-            Call cbTemp()
+            objRowIndex = cboval13.selectedindex
+            Call cbSelectRow()
         Catch
             Exit Sub
         End Try
@@ -242,8 +242,8 @@ Private Sub cboval13_GotFocus(ByVal sender As Object, ByVal e As System.EventArg
 
 Private Sub cboval14_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval14.selectedindexchanged
         Try
-            objTemp = cboval14.selectedindex
-            Call cbTemp()
+            objRowIndex = cboval14.selectedindex
+            Call cbSelectRow()
         Catch
             Exit Sub
         End Try
@@ -255,8 +255,8 @@ Private Sub cboval14_GotFocus(ByVal sender As Object, ByVal e As System.EventArg
 
 Private Sub cboval15_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval15.selectedindexchanged
         Try
-            objTemp = cboval15.selectedindex
-            Call cbTemp()
+            objRowIndex = cboval15.selectedindex
+            Call cbSelectRow()
         Catch
             Exit Sub
         End Try
@@ -278,7 +278,7 @@ End Sub
     ''' Resets list and text only for combos that are currently visible. Hidden combos keep their
     ''' items.
     ''' </summary>
-    Sub clsCMD()
+    Sub cbClearLists()
         If cboval0.Visible = True Then
             cboval0.Items.Clear()
             cboval0.Text = ""
@@ -498,7 +498,7 @@ Private Sub lstProperties_SelectedIndexChanged(ByVal sender As System.Object, By
 
 
         ' Records are appended in the order the recordset returns them. That order sets the row
-        ' index that cbTemp uses to align the columns.
+        ' index that cbSelectRow uses to align the columns.
         Do While Not rec1.EOF
 
             ' Field 0 is skipped and fields 1 to 16 map to cboval0 to cboval15. Every PropFlow row

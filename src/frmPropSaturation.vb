@@ -19,80 +19,80 @@ Partial Public Class frmPropSaturation
     ''' </summary>
     Private bytSelectItem As String
     ''' <summary>
-    ''' Last row index picked in any box; cbTemp copies it to all eight.
+    ''' Last row index picked in any box; cbSelectRow copies it to all eight.
     ''' </summary>
-    Private objTemp As Object
+    Private objRowIndex As Object
 #End Region
     ''' <summary>
-    ''' Moves every box to row objTemp. Each assignment raises that box's SelectedIndexChanged,
+    ''' Moves every box to row objRowIndex. Each assignment raises that box's SelectedIndexChanged,
     ''' which calls back here. The chain ends once every box already sits on that row, because the
     ''' index no longer changes.
     ''' </summary>
-    Private Sub cbTemp()
-        cbval0.SelectedIndex = objTemp
-        cbval1.SelectedIndex = objTemp
-        cbval2.SelectedIndex = objTemp
-        cbval3.SelectedIndex = objTemp
-        cbval4.SelectedIndex = objTemp
-        cbval5.SelectedIndex = objTemp
-        cbval6.SelectedIndex = objTemp
-        cbval7.SelectedIndex = objTemp
+    Private Sub cbSelectRow()
+        cbval0.SelectedIndex = objRowIndex
+        cbval1.SelectedIndex = objRowIndex
+        cbval2.SelectedIndex = objRowIndex
+        cbval3.SelectedIndex = objRowIndex
+        cbval4.SelectedIndex = objRowIndex
+        cbval5.SelectedIndex = objRowIndex
+        cbval6.SelectedIndex = objRowIndex
+        cbval7.SelectedIndex = objRowIndex
     End Sub
     Private Sub cbval0_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbval0.SelectedIndexChanged
-        ' The empty Catch drops any error from cbTemp, such as a row index a box cannot take.
+        ' The empty Catch drops any error from cbSelectRow, such as a row index a box cannot take.
         ' Boxes after the failing one keep their old row.
         Try
-            objTemp = cbval0.SelectedIndex
-            cbTemp()
+            objRowIndex = cbval0.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
     Private Sub cbval1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbval1.SelectedIndexChanged
         Try
-            objTemp = cbval1.SelectedIndex
-            cbTemp()
+            objRowIndex = cbval1.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
     Private Sub cbval2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbval2.SelectedIndexChanged
         Try
-            objTemp = cbval2.SelectedIndex
-            cbTemp()
+            objRowIndex = cbval2.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
     Private Sub cbval3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbval3.SelectedIndexChanged
         Try
-            objTemp = cbval3.SelectedIndex
-            cbTemp()
+            objRowIndex = cbval3.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
     Private Sub cbval4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbval4.SelectedIndexChanged
         Try
-            objTemp = cbval4.SelectedIndex
-            cbTemp()
+            objRowIndex = cbval4.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
     Private Sub cbval5_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbval5.SelectedIndexChanged
         Try
-            objTemp = cbval5.SelectedIndex
-            cbTemp()
+            objRowIndex = cbval5.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
     Private Sub cbval6_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbval6.SelectedIndexChanged
         Try
-            objTemp = cbval6.SelectedIndex
-            cbTemp()
+            objRowIndex = cbval6.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
     Private Sub cbval7_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbval7.SelectedIndexChanged
         Try
-            objTemp = cbval7.SelectedIndex
-            cbTemp()
+            objRowIndex = cbval7.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
@@ -294,7 +294,7 @@ Partial Public Class frmPropSaturation
         rec1.Open("select * from PropSaturation where PID= '" & bytSelectItem & "'", con) 'display prop from database
         While Not rec1.EOF  'move to the end of record
             ' Every box gets exactly one item per record, in the same order, so index i means the
-            ' same table row in all eight boxes; cbTemp depends on this. Column 0 is not shown,
+            ' same table row in all eight boxes; cbSelectRow depends on this. Column 0 is not shown,
             ' and columns 1 to 8 feed cbval0 to cbval7. cbval7 is filled even while hidden, which
             ' keeps its count equal to the others.
             cbval0.Items.Add(rec1.Fields(1).Value) 'add the record to combo box

@@ -10,22 +10,22 @@ Partial Public Class frmPropertyACMotors
 
     End Sub
 
-    Dim objTemp
+    Dim objRowIndex
 
     ''' <summary>
     ''' Every column's combo box is set to the same row so all columns show one record; each
     ''' assignment can raise that box's SelectedIndexChanged, which calls back here with the same
     ''' index.
     ''' </summary>
-    Private Sub cbTemp()
-        cbval0.SelectedIndex = objTemp
-        cbval1.SelectedIndex = objTemp
-        cbval2.SelectedIndex = objTemp
-        cbval3.SelectedIndex = objTemp
-        cbval4.SelectedIndex = objTemp
-        cbval5.SelectedIndex = objTemp
-        cbval6.SelectedIndex = objTemp
-        cbval7.SelectedIndex = objTemp
+    Private Sub cbSelectRow()
+        cbval0.SelectedIndex = objRowIndex
+        cbval1.SelectedIndex = objRowIndex
+        cbval2.SelectedIndex = objRowIndex
+        cbval3.SelectedIndex = objRowIndex
+        cbval4.SelectedIndex = objRowIndex
+        cbval5.SelectedIndex = objRowIndex
+        cbval6.SelectedIndex = objRowIndex
+        cbval7.SelectedIndex = objRowIndex
     End Sub
 
     Private Sub frmPropertyACMotors_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -40,8 +40,8 @@ Partial Public Class frmPropertyACMotors
         Try
             ' A box with fewer items than this index throws on assignment; the empty Catch leaves
             ' the remaining boxes unchanged.
-            objTemp = cbval0.SelectedIndex
-            cbTemp()
+            objRowIndex = cbval0.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
@@ -49,7 +49,7 @@ Partial Public Class frmPropertyACMotors
     ''' <summary>
     ''' Only visible boxes are emptied, so the caller must set visibility first.
     ''' </summary>
-    Public Sub clsCMD()
+    Public Sub cbClearLists()
         If cbval0.Visible = True Then
             cbval0.Items.Clear()
             cbval0.Text = ""
@@ -121,56 +121,56 @@ Partial Public Class frmPropertyACMotors
 
     Private Sub cbval1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbval1.SelectedIndexChanged
         Try
-            objTemp = cbval1.SelectedIndex
-            cbTemp()
+            objRowIndex = cbval1.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
 
     Private Sub cbval2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbval2.SelectedIndexChanged
         Try
-            objTemp = cbval2.SelectedIndex
-            cbTemp()
+            objRowIndex = cbval2.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
 
     Private Sub cbval3_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbval3.SelectedIndexChanged
         Try
-            objTemp = cbval3.SelectedIndex
-            cbTemp()
+            objRowIndex = cbval3.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
 
     Private Sub cbval4_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbval4.SelectedIndexChanged
         Try
-            objTemp = cbval4.SelectedIndex
-            cbTemp()
+            objRowIndex = cbval4.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
 
     Private Sub cbval5_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbval5.SelectedIndexChanged
         Try
-            objTemp = cbval5.SelectedIndex
-            cbTemp()
+            objRowIndex = cbval5.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
 
     Private Sub cbval6_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbval6.SelectedIndexChanged
         Try
-            objTemp = cbval6.SelectedIndex
-            cbTemp()
+            objRowIndex = cbval6.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
 
     Private Sub cbval7_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbval7.SelectedIndexChanged
         Try
-            objTemp = cbval7.SelectedIndex
-            cbTemp()
+            objRowIndex = cbval7.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
@@ -189,8 +189,8 @@ Partial Public Class frmPropertyACMotors
             lblVal6.Text = ""
             lblVal7.Text = ""
 
-            ' Hidden before clsCMD runs, so these three boxes are not emptied for the single-phase
-            ' table.
+            ' Hidden before cbClearLists runs, so these three boxes are not emptied for the
+            ' single-phase table.
             cbval5.Visible = False
             cbval6.Visible = False
             cbval7.Visible = False
@@ -207,7 +207,7 @@ Partial Public Class frmPropertyACMotors
             lblVal7.Text = "2300V"
 
 
-            ' Made visible before clsCMD so rows left from an earlier table are cleared before
+            ' Made visible before cbClearLists so rows left from an earlier table are cleared before
             ' reloading.
             cbval5.Visible = True
             cbval6.Visible = True
@@ -231,13 +231,13 @@ Partial Public Class frmPropertyACMotors
             cbval7.Visible = True
         End If
 
-        clsCMD()
+        cbClearLists()
 
         ' The PID is matched as text, for example '2' for the second list entry.
         rec1.Open("select * from PropACMotor where PID='" & bytSelectItem & "'", con)
 
         ' Each record adds one item to every box, so item n in any column belongs to the same
-        ' record and the shared index in cbTemp stays aligned. Fields 1 to 8 are read for every
+        ' record and the shared index in cbSelectRow stays aligned. Fields 1 to 8 are read for every
         ' row, whichever boxes are visible.
         Do While Not rec1.EOF
             cbval0.Items.Add(rec1.Fields(1).Value)

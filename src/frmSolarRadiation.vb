@@ -14,20 +14,20 @@ Partial Public Class frmSolarRadiation
     End Sub
 
     Dim a() As String
-    Dim objTemp
+    Dim objRowIndex
     ''' <summary>
     ''' Moves all six boxes to the same row index so the values shown belong to one record. Each
     ''' assignment raises that box's SelectedIndexChanged, which calls back here with the same
     ''' index.
     ''' </summary>
-    Private Sub cbTemp()
+    Private Sub cbSelectRow()
 
-        cbo1.SelectedIndex = objTemp
-        cbo2.SelectedIndex = objTemp
-        cbo3.SelectedIndex = objTemp
-        cbo4.SelectedIndex = objTemp
-        cbo5.SelectedIndex = objTemp
-        cbo6.SelectedIndex = objTemp
+        cbo1.SelectedIndex = objRowIndex
+        cbo2.SelectedIndex = objRowIndex
+        cbo3.SelectedIndex = objRowIndex
+        cbo4.SelectedIndex = objRowIndex
+        cbo5.SelectedIndex = objRowIndex
+        cbo6.SelectedIndex = objRowIndex
 
     End Sub
 
@@ -58,11 +58,11 @@ Partial Public Class frmSolarRadiation
 
     Private Sub cbo1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo1.SelectedIndexChanged
 
-        ' With no selection the index is -1, so cbTemp clears all boxes and SelectedItem is
+        ' With no selection the index is -1, so cbSelectRow clears all boxes and SelectedItem is
         ' Nothing; the catch swallows that error and the title keeps its old text.
         Try
-            objTemp = cbo1.SelectedIndex
-            cbTemp()
+            objRowIndex = cbo1.SelectedIndex
+            cbSelectRow()
             lblTitle.Text = cbo1.SelectedItem.ToString
 
         Catch
@@ -76,7 +76,7 @@ Partial Public Class frmSolarRadiation
     ''' Hidden boxes keep their items, so after this call they no longer line up by index with the
     ''' cleared ones.
     ''' </summary>
-    Public Sub cmCLS()
+    Public Sub cbClearLists()
 
         If cbo1.Visible = True Then
             cbo1.Items.Clear()
@@ -134,8 +134,8 @@ Partial Public Class frmSolarRadiation
     Private Sub cbo2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo2.SelectedIndexChanged
 
         Try
-            objTemp = cbo2.SelectedIndex
-            cbTemp()
+            objRowIndex = cbo2.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
 
@@ -151,8 +151,8 @@ Partial Public Class frmSolarRadiation
 
     Private Sub cbo3_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo3.SelectedIndexChanged
         Try
-            objTemp = cbo3.SelectedIndex
-            cbTemp()
+            objRowIndex = cbo3.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
@@ -163,8 +163,8 @@ Partial Public Class frmSolarRadiation
 
     Private Sub cbo4_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo4.SelectedIndexChanged
         Try
-            objTemp = cbo4.SelectedIndex
-            cbTemp()
+            objRowIndex = cbo4.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
@@ -175,8 +175,8 @@ Partial Public Class frmSolarRadiation
 
     Private Sub Cbo5_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo5.SelectedIndexChanged
         Try
-            objTemp = cbo5.SelectedIndex
-            cbTemp()
+            objRowIndex = cbo5.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
@@ -187,8 +187,8 @@ Partial Public Class frmSolarRadiation
 
     Private Sub cbo6_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo6.SelectedIndexChanged
         Try
-            objTemp = cbo6.SelectedIndex
-            cbTemp()
+            objRowIndex = cbo6.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub

@@ -5,7 +5,7 @@ Public Class frmSteelShapes
     ''' Holds the index being spread to all combos. Nested handler calls overwrite it with the same
     ''' value, so it stays consistent.
     ''' </summary>
-    Dim objTemp As Object
+    Dim objRowIndex As Object
 
     Public Sub New()
         MyBase.New()
@@ -16,24 +16,24 @@ Public Class frmSteelShapes
     ''' Each assignment raises that combo's SelectedIndexChanged, which stores the same index and
     ''' calls back here. The chain settles because every combo then already holds that index.
     ''' </summary>
-    Private Sub cbTemp()
+    Private Sub cbSelectRow()
         ' Index i in every combo came from the same record, so one index selects one whole row
         ' across all eight.
-        cboval0.SelectedIndex = objTemp
-        cboval1.SelectedIndex = objTemp
-        cboval2.SelectedIndex = objTemp
-        cboval3.SelectedIndex = objTemp
-        cboval4.SelectedIndex = objTemp
-        cboval5.SelectedIndex = objTemp
-        cboval6.SelectedIndex = objTemp
-        cboval7.SelectedIndex = objTemp
+        cboval0.SelectedIndex = objRowIndex
+        cboval1.SelectedIndex = objRowIndex
+        cboval2.SelectedIndex = objRowIndex
+        cboval3.SelectedIndex = objRowIndex
+        cboval4.SelectedIndex = objRowIndex
+        cboval5.SelectedIndex = objRowIndex
+        cboval6.SelectedIndex = objRowIndex
+        cboval7.SelectedIndex = objRowIndex
     End Sub
 
     ''' <summary>
     ''' Clearing drops each selection to -1, which raises the handlers and sets every combo to -1
     ''' before new rows arrive.
     ''' </summary>
-    Public Sub clr()
+    Public Sub cbClearLists()
         cboval0.Items.Clear()
         cboval1.Items.Clear()
         cboval2.Items.Clear()
@@ -112,7 +112,7 @@ Public Class frmSteelShapes
 
         ' Without this, rows of the new type would be appended after the old ones and indexes
         ' would stop lining up.
-        clr()
+        cbClearLists()
 
         rec1 = New InTheHand.AdoceNet.Recordset
         rec1.Open("select * from PropSteel where PID='" & bytselectitem & "'", con)
@@ -137,64 +137,64 @@ Public Class frmSteelShapes
         ' An index one combo does not hold throws here. The empty Catch drops it, and any combos
         ' not yet set keep their previous selection.
         Try
-            objTemp = cboval0.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval0.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
 
     Private Sub cboval1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval1.SelectedIndexChanged
         Try
-            objTemp = cboval1.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval1.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
 
     Private Sub cboval2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval2.SelectedIndexChanged
         Try
-            objTemp = cboval2.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval2.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
 
     Private Sub cboval3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval3.SelectedIndexChanged
         Try
-            objTemp = cboval3.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval3.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
 
     Private Sub cboval4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval4.SelectedIndexChanged
         Try
-            objTemp = cboval4.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval4.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
 
     Private Sub cboval5_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval5.SelectedIndexChanged
         Try
-            objTemp = cboval5.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval5.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
 
     Private Sub cboval6_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval6.SelectedIndexChanged
         Try
-            objTemp = cboval6.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval6.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
 
     Private Sub cboval7_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboval7.SelectedIndexChanged
         Try
-            objTemp = cboval7.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval7.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub

@@ -12,23 +12,23 @@ Partial Public Class frmWireTable
     End Sub
 
     ''' <summary>
-    ''' Holds the row index picked in any box until cbTemp applies it to all eight.
+    ''' Holds the row index picked in any box until cbSelectRow applies it to all eight.
     ''' </summary>
-    Dim objTemp As Object
+    Dim objRowIndex As Object
     ''' <summary>
     ''' Puts all eight boxes on the same row, so every column shows values from one record. Setting
     ''' a box's SelectedIndex can raise its SelectedIndexChanged, which calls back here with the
     ''' same index.
     ''' </summary>
-    Private Sub cbTemp()
-        cboval0.SelectedIndex = CInt(objTemp)
-        cboval1.SelectedIndex = CInt(objTemp)
-        cboval2.SelectedIndex = CInt(objTemp)
-        cboval3.SelectedIndex = CInt(objTemp)
-        cboval4.SelectedIndex = CInt(objTemp)
-        cboval5.SelectedIndex = CInt(objTemp)
-        cboval6.SelectedIndex = CInt(objTemp)
-        cboval7.SelectedIndex = CInt(objTemp)
+    Private Sub cbSelectRow()
+        cboval0.SelectedIndex = CInt(objRowIndex)
+        cboval1.SelectedIndex = CInt(objRowIndex)
+        cboval2.SelectedIndex = CInt(objRowIndex)
+        cboval3.SelectedIndex = CInt(objRowIndex)
+        cboval4.SelectedIndex = CInt(objRowIndex)
+        cboval5.SelectedIndex = CInt(objRowIndex)
+        cboval6.SelectedIndex = CInt(objRowIndex)
+        cboval7.SelectedIndex = CInt(objRowIndex)
     End Sub
     ''' <summary>
     ''' The order of these items fixes SelectedIndex 0 to 3, which the selection handler maps to PID
@@ -44,7 +44,7 @@ Partial Public Class frmWireTable
     ''' Empties only visible boxes. A hidden box would keep its old rows, and its indexes would no
     ''' longer line up with the refilled boxes.
     ''' </summary>
-    Public Sub clsCMD()
+    Public Sub cbClearLists()
         If cboval0.Visible = True Then
             cboval0.Items.Clear()
             cboval0.Text = ""
@@ -166,7 +166,7 @@ Partial Public Class frmWireTable
         End If
         ' Must run before the refill, or new rows are appended after the previous table's rows and
         ' every index shifts.
-        clsCMD()
+        cbClearLists()
         rec1 = New Recordset
         rec2 = New Recordset
         rec1.Open("select * from PropWire  where PID='" & bytSelectItem & "'", con)
@@ -190,66 +190,66 @@ Partial Public Class frmWireTable
 
     Private Sub cboval0_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval0.SelectedIndexChanged
         Try
-            ' An emptied box can report -1, which cbTemp passes on to clear the selection in every
-            ' box.
-            objTemp = cboval0.SelectedIndex
-            cbTemp()
+            ' An emptied box can report -1, which cbSelectRow passes on to clear the selection in
+            ' every box.
+            objRowIndex = cboval0.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
 
     Private Sub cboval1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval1.SelectedIndexChanged
         Try
-            objTemp = cboval1.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval1.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
 
     Private Sub cboval2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval2.SelectedIndexChanged
         Try
-            objTemp = cboval2.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval2.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
 
     Private Sub cboval3_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval3.SelectedIndexChanged
         Try
-            objTemp = cboval3.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval3.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
 
     Private Sub cboval4_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval4.SelectedIndexChanged
         Try
-            objTemp = cboval4.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval4.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
 
     Private Sub cboval5_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval5.SelectedIndexChanged
         Try
-            objTemp = cboval5.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval5.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
 
     Private Sub cboval6_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval6.SelectedIndexChanged
         Try
-            objTemp = cboval6.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval6.SelectedIndex
+            cbSelectRow()
         Catch
         End Try
     End Sub
 
     Private Sub cboval7_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboval7.SelectedIndexChanged
         Try
-            objTemp = cboval7.SelectedIndex
-            cbTemp()
+            objRowIndex = cboval7.SelectedIndex
+            cbSelectRow()
 
         Catch
         End Try
