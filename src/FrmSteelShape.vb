@@ -14,7 +14,7 @@ Partial Public Class FrmSteelShape
     ''' objRowIndex holds a SelectedIndex as text. It is converted back to an integer when
     ''' cbSelectRow assigns it.
     ''' </summary>
-    Private byteitem, objRowIndex As String
+    Private bytSelectItem, objRowIndex As String
     ''' <summary>
     ''' Shows the same row position in all eight lists, so every field displays one section. This
     ''' holds only while each list was filled from the same records in the same order.
@@ -32,7 +32,7 @@ Partial Public Class FrmSteelShape
         cboval7.SelectedIndex = objRowIndex
     End Sub
     Private Sub FrmSteelShape_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        byteitem = 0
+        bytSelectItem = 0
         ' The list order fixes the PID code: item n loads rows whose PID is n + 1.
         lstProperty.Items.Add("Steel Channels (US)")
         lstProperty.Items.Add("Steel Channels (Met)")
@@ -50,8 +50,8 @@ Partial Public Class FrmSteelShape
     Private Sub lstProperty_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstProperty.SelectedIndexChanged
         If lstProperty.SelectedIndex = 0 Then
             ' Example: index 0 gives PID 1 and index 5 gives PID 6. With no selection, no branch
-            ' runs and byteitem keeps its last value, which is 0 on first load.
-            byteitem = 1
+            ' runs and bytSelectItem keeps its last value, which is 0 on first load.
+            bytSelectItem = 1
             lblval0.Text = "Ch.Section(h(in) X w(in))"
             lblval1.Text = "Web Thickness(in)"
             lblval2.Text = "Flange Width(in)"
@@ -61,7 +61,7 @@ Partial Public Class FrmSteelShape
             lblval6.Text = "I y-y (in4)"
             lblval7.Text = "x (in)"
         ElseIf lstProperty.SelectedIndex = 1 Then
-            byteitem = 2
+            bytSelectItem = 2
             lblval0.Text = "Ch. Section"
             lblval1.Text = "Weight (kg/m)"
             lblval2.Text = "Web Thickness(mm)"
@@ -71,7 +71,7 @@ Partial Public Class FrmSteelShape
             lblval6.Text = "I y-y (mm4)"
             lblval7.Text = "x(mm)"
         ElseIf lstProperty.SelectedIndex = 2 Then
-            byteitem = 3
+            bytSelectItem = 3
             lblval0.Text = "Designation(D(in)X FW(in)"
             lblval1.Text = "Weight(lb/ft)"
             lblval2.Text = "Depth (in)"
@@ -82,7 +82,7 @@ Partial Public Class FrmSteelShape
             lblval7.Text = "I y-y (in4)"
 
         ElseIf lstProperty.SelectedIndex = 3 Then
-            byteitem = 4
+            bytSelectItem = 4
             lblval0.Text = "I-Beam Section"
             lblval1.Text = "Weight (kg/m)"
             lblval2.Text = "Web Thickness (mm)"
@@ -92,7 +92,7 @@ Partial Public Class FrmSteelShape
             lblval6.Text = "I x-x (mm4)"
             lblval7.Text = "I y-y (mm4)"
         ElseIf lstProperty.SelectedIndex = 4 Then
-            byteitem = 5
+            bytSelectItem = 5
             lblval0.Text = "I-Beam Section"
             lblval1.Text = "Depth(mm)"
             lblval2.Text = "Web Thickness (mm)"
@@ -103,7 +103,7 @@ Partial Public Class FrmSteelShape
             lblval7.Text = "I y-y (mm4)"
 
         ElseIf lstProperty.SelectedIndex = 5 Then
-            byteitem = 6
+            bytSelectItem = 6
             lblval0.Text = "Designation(D(in)X FW(in))"
             lblval1.Text = "Nominal Depth (in)"
             lblval2.Text = "Weight(lb/ft)"
@@ -118,9 +118,9 @@ Partial Public Class FrmSteelShape
         ' the old ones, and row positions would no longer line up across lists.
         cbClearLists()
         rec1 = New Recordset()
-        ' PID is compared as quoted text, so byteitem is written into the query as a string such
-        ' as '3'.
-        rec1.Open("select * from PropSteel where PID='" & byteitem & "'", con)
+        ' PID is compared as quoted text, so bytSelectItem is written into the query as a string
+        ' such as '3'.
+        rec1.Open("select * from PropSteel where PID='" & bytSelectItem & "'", con)
         ' Column 1 of each row goes to list 0, column 2 to list 1, and so on through column 8. An
         ' empty result leaves all lists empty.
         Do Until rec1.EOF = True
