@@ -117,8 +117,6 @@ Public Class frmoption
     ''' the current mode.
     ''' </summary>
     Private Sub cmdHideSel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHideSel.Click
-        Dim c As Integer
-        c = 0
         ' An empty list has no selected item, and there is nothing to move.
         If (intActiveList = 0 And lst1.SelectedValue Is Nothing) Or (intActiveList = 1 And lst2.SelectedValue Is Nothing) Then Exit Sub
         If intActiveList = 0 Then
@@ -248,101 +246,57 @@ Public Class frmoption
         End If
 
         If bytflgIndex = 2 Then
-            If intActiveList = 0 Then
-                rec1 = New InTheHand.AdoceNet.Recordset
-                rec1.Open("select * from tbGroup ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
-                While rec1.EOF = False
-                    rec1.Fields(5).Value = "1"
-                    rec1.Update()
-                    rec1.MoveNext()
-                End While
-                rec1.Close()
-            Else
-                rec1 = New InTheHand.AdoceNet.Recordset
-                ' With no where clause the loop visits every row, saving each one before MoveNext.
-                ' On an empty table EOF is already true and nothing is written.
-                rec1.Open("select * from tbGroup ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
-                While rec1.EOF = False
-                    rec1.Fields(5).Value = "1"
-                    rec1.Update()
-                    rec1.MoveNext()
-                End While
+            rec1 = New InTheHand.AdoceNet.Recordset
+            ' With no where clause the loop visits every row, saving each one before MoveNext.
+            ' On an empty table EOF is already true and nothing is written.
+            rec1.Open("select * from tbGroup ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
+            While rec1.EOF = False
+                rec1.Fields(5).Value = "1"
+                rec1.Update()
+                rec1.MoveNext()
+            End While
 
-                rec1.Close()
-            End If
+            rec1.Close()
             rbutGroup_CheckedChanged(sender, e)
 
         End If
 
         If bytflgIndex = 1 Then
-            If intActiveList = 0 Then
-                rec1 = New InTheHand.AdoceNet.Recordset
-                rec1.Open("select * from tbMain ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
-                While rec1.EOF = False
-                    rec1.Fields(47).Value = "1"
-                    rec1.Update()
-                    rec1.MoveNext()
-                End While
-                rec1.Close()
-            Else
-                rec1 = New InTheHand.AdoceNet.Recordset
-                ' This covers all of tbMain, so formulas in every group change, not only those of
-                ' the group shown in the combo.
-                rec1.Open("select * from tbMain ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
-                While rec1.EOF = False
-                    rec1.Fields(47).Value = "1"
-                    rec1.Update()
-                    rec1.MoveNext()
-                End While
-                rec1.Close()
-            End If
+            rec1 = New InTheHand.AdoceNet.Recordset
+            ' This covers all of tbMain, so formulas in every group change, not only those of
+            ' the group shown in the combo.
+            rec1.Open("select * from tbMain ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
+            While rec1.EOF = False
+                rec1.Fields(47).Value = "1"
+                rec1.Update()
+                rec1.MoveNext()
+            End While
+            rec1.Close()
             cbProperty1_SelectedIndexChanged(sender, e)
         End If
 
         If bytflgIndex = 3 Then
-            If intActiveList = 0 Then
-                rec1 = New InTheHand.AdoceNet.Recordset
-                rec1.Open("select * from tbProperty ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
-                While rec1.EOF = False
-                    rec1.Fields(2).Value = "1"
-                    rec1.Update()
-                    rec1.MoveNext()
-                End While
-                rec1.Close()
-            Else
-                rec1 = New InTheHand.AdoceNet.Recordset
-                rec1.Open("select * from tbProperty ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
-                While rec1.EOF = False
-                    rec1.Fields(2).Value = "1"
-                    rec1.Update()
-                    rec1.MoveNext()
-                End While
-                rec1.Close()
-            End If
+            rec1 = New InTheHand.AdoceNet.Recordset
+            rec1.Open("select * from tbProperty ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
+            While rec1.EOF = False
+                rec1.Fields(2).Value = "1"
+                rec1.Update()
+                rec1.MoveNext()
+            End While
+            rec1.Close()
             rButProperty_CheckedChanged(sender, e)
         End If
 
         If bytflgIndex = 0 Then
-            If intActiveList = 0 Then
-                rec1 = New InTheHand.AdoceNet.Recordset
-                rec1.Open("select * from tbUnits ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
-                While rec1.EOF = False
-                    rec1.Fields(4).Value = "1"
-                    rec1.Update()
-                    rec1.MoveNext()
-                End While
-                rec1.Close()
-            Else
-                rec1 = New InTheHand.AdoceNet.Recordset
-                ' All units of every property change, not only those of the property in the combo.
-                rec1.Open("select * from tbUnits ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
-                While rec1.EOF = False
-                    rec1.Fields(4).Value = "1"
-                    rec1.Update()
-                    rec1.MoveNext()
-                End While
-                rec1.Close()
-            End If
+            rec1 = New InTheHand.AdoceNet.Recordset
+            ' All units of every property change, not only those of the property in the combo.
+            rec1.Open("select * from tbUnits ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
+            While rec1.EOF = False
+                rec1.Fields(4).Value = "1"
+                rec1.Update()
+                rec1.MoveNext()
+            End While
+            rec1.Close()
             cbProperty1_SelectedIndexChanged(sender, e)
         End If
 
@@ -361,99 +315,55 @@ Public Class frmoption
 
         End If
         If bytflgIndex = 2 Then
-            If intActiveList = 0 Then
-                rec1 = New InTheHand.AdoceNet.Recordset
-                rec1.Open("select * from tbGroup ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
-                While rec1.EOF = False
-                    rec1.Fields(5).Value = "0"
-                    rec1.Update()
-                    rec1.MoveNext()
-                End While
-                rec1.Close()
-            Else
-                rec1 = New InTheHand.AdoceNet.Recordset
-                ' Visits every row. An empty table leaves the loop at once.
-                rec1.Open("select * from tbGroup ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
-                While rec1.EOF = False
-                    rec1.Fields(5).Value = "0"
-                    rec1.Update()
-                    rec1.MoveNext()
-                End While
-                rec1.Close()
-            End If
+            rec1 = New InTheHand.AdoceNet.Recordset
+            ' Visits every row. An empty table leaves the loop at once.
+            rec1.Open("select * from tbGroup ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
+            While rec1.EOF = False
+                rec1.Fields(5).Value = "0"
+                rec1.Update()
+                rec1.MoveNext()
+            End While
+            rec1.Close()
             rbutGroup_CheckedChanged(sender, e)
 
         End If
 
         If bytflgIndex = 1 Then
 
-            If intActiveList = 0 Then
-                rec1 = New InTheHand.AdoceNet.Recordset
-                rec1.Open("select * from tbMain ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
-                While rec1.EOF = False
-                    rec1.Fields(47).Value = "0"
-                    rec1.Update()
-                    rec1.MoveNext()
-                End While
-                rec1.Close()
-            Else
-                rec1 = New InTheHand.AdoceNet.Recordset
-                ' Resets the flag on formulas in every group, not only the selected one.
-                rec1.Open("select * from tbMain ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
-                While rec1.EOF = False
-                    rec1.Fields(47).Value = "0"
-                    rec1.Update()
-                    rec1.MoveNext()
-                End While
-                rec1.Close()
-            End If
+            rec1 = New InTheHand.AdoceNet.Recordset
+            ' Resets the flag on formulas in every group, not only the selected one.
+            rec1.Open("select * from tbMain ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
+            While rec1.EOF = False
+                rec1.Fields(47).Value = "0"
+                rec1.Update()
+                rec1.MoveNext()
+            End While
+            rec1.Close()
             cbProperty1_SelectedIndexChanged(sender, e)
         End If
 
         If bytflgIndex = 3 Then
-            If intActiveList = 0 Then
-                rec1 = New InTheHand.AdoceNet.Recordset
-                rec1.Open("select * from tbProperty ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
-                While rec1.EOF = False
-                    rec1.Fields(2).Value = "0"
-                    rec1.Update()
-                    rec1.MoveNext()
-                End While
-                rec1.Close()
-            Else
-                rec1 = New InTheHand.AdoceNet.Recordset
-                rec1.Open("select * from tbProperty ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
-                While rec1.EOF = False
-                    rec1.Fields(2).Value = "0"
-                    rec1.Update()
-                    rec1.MoveNext()
-                End While
-                rec1.Close()
-            End If
+            rec1 = New InTheHand.AdoceNet.Recordset
+            rec1.Open("select * from tbProperty ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
+            While rec1.EOF = False
+                rec1.Fields(2).Value = "0"
+                rec1.Update()
+                rec1.MoveNext()
+            End While
+            rec1.Close()
             rButProperty_CheckedChanged(sender, e)
         End If
 
         If bytflgIndex = 0 Then
-            If intActiveList = 0 Then
-                rec1 = New InTheHand.AdoceNet.Recordset
-                rec1.Open("select * from tbUnits ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
-                While rec1.EOF = False
-                    rec1.Fields(4).Value = "0"
-                    rec1.Update()
-                    rec1.MoveNext()
-                End While
-                rec1.Close()
-            Else
-                rec1 = New InTheHand.AdoceNet.Recordset
-                ' Resets the flag on units of every property.
-                rec1.Open("select * from tbUnits ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
-                While rec1.EOF = False
-                    rec1.Fields(4).Value = "0"
-                    rec1.Update()
-                    rec1.MoveNext()
-                End While
-                rec1.Close()
-            End If
+            rec1 = New InTheHand.AdoceNet.Recordset
+            ' Resets the flag on units of every property.
+            rec1.Open("select * from tbUnits ", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text)
+            While rec1.EOF = False
+                rec1.Fields(4).Value = "0"
+                rec1.Update()
+                rec1.MoveNext()
+            End While
+            rec1.Close()
             cbProperty1_SelectedIndexChanged(sender, e)
         End If
 
